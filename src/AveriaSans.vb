@@ -1,0 +1,33 @@
+Imports System.Drawing.Text
+Imports System.Runtime.InteropServices
+
+Module AveriaSans
+
+    Private _SF As PrivateFontCollection = Nothing
+
+    Public ReadOnly Property GetInstance(ByVal Size As Single, ByVal style As FontStyle) As Font
+        Get
+            If _SF Is Nothing Then
+                LoadFont()
+            End If
+            Return New Font(_SF.Families(0), Size, style)
+        End Get
+    End Property
+
+    Private Sub LoadFont()
+        Try
+            _SF = New PrivateFontCollection
+            Dim fontMemPointer As IntPtr = Marshal.AllocCoTaskMem(My.Resources.AveriaSans_Regular.Length)
+            Marshal.Copy(My.Resources.AveriaSans_Regular, 0, fontMemPointer, My.Resources.AveriaSans_Regular.Length)
+            _SF.AddMemoryFont(fontMemPointer, My.Resources.AveriaSans_Regular.Length)
+            Marshal.FreeCoTaskMem(fontMemPointer)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Public Sub Make_font(ByVal l As Label)
+        l.Font = GetInstance(l.Font.Size, FontStyle.Regular)
+        l.UseCompatibleTextRendering = True
+    End Sub
+End Module

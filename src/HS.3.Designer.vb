@@ -1,0 +1,55 @@
+Partial Class HS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBox11 As Windows.Forms.PictureBox
+    Friend WithEvents PictureBox12 As Windows.Forms.PictureBox
+    Friend WithEvents Ort As Windows.Forms.TextBox
+    Friend WithEvents Label5 As Windows.Forms.Label
+    Friend WithEvents Bild As Windows.Forms.TextBox
+    Friend WithEvents AktUser As Windows.Forms.Label
+    Friend WithEvents Panel3 As Windows.Forms.Panel
+    Friend WithEvents Inhaber As Windows.Forms.TextBox
+    Friend WithEvents Label10 As Windows.Forms.Label
+    Friend WithEvents AktPfad As Windows.Forms.Label
+    Friend WithEvents PictureBox20 As Windows.Forms.PictureBox
+    Friend WithEvents ToolStripMenuItem4 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem7 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents Safety As Windows.Forms.Label
+    Friend WithEvents PictureBox3 As Windows.Forms.PictureBox
+    Friend WithEvents PrintDocument1 As Printing.PrintDocument
+    Friend WithEvents ToolStripMenuItem8 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents Label11 As Windows.Forms.Label
+    Friend WithEvents Servericon As Windows.Forms.PictureBox
+    Friend WithEvents ToolStripMenuItem9 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem10 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem11 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EinstellungenToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Status As Windows.Forms.Label
+    Friend WithEvents ToolStripMenuItem13 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents Version As Windows.Forms.Label
+    Friend WithEvents Update As Windows.Forms.Label
+    Friend WithEvents Label13 As Windows.Forms.Label
+    Friend WithEvents AutostartToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As Windows.Forms.ToolTip
+    Friend WithEvents Label12 As Windows.Forms.Label
+    Friend WithEvents PictureBox17 As Windows.Forms.PictureBox
+    Friend WithEvents PictureBox23 As Windows.Forms.PictureBox
+    Friend WithEvents PictureBox22 As Windows.Forms.PictureBox
+    Friend WithEvents ToolStripMenuItem15 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem16 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem17 As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem18 As Windows.Forms.ToolStripMenuItem
+End Class

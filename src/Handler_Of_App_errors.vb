@@ -1,0 +1,91 @@
+Imports System.Net
+Imports System.Net.Mail
+Imports MySql.Data.MySqlClient
+Imports System.Threading
+Imports System.Net.WebRequestMethods
+
+Public Class Handler_Of_App_errors
+    Dim Fehlerb As String
+    Dim anhänge As New List(Of String)
+    Private Sub Programmfehler_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Public Sub showerror(Beschreibung As String, Moduletarget As String, Source As String, Exeption As String)
+
+        ' Senden puts this text in the mail body. If showerror was never called, the body holds
+        ' only the date and the fixed sentence.
+        Fehlerb = "Fehler Beschreibung: " & Beschreibung & vbCrLf & vbCrLf & "Fehler aufgetreten in: " & Source & vbCrLf & "Fehler in Modul: " & Moduletarget & vbCrLf & "Fehler exeption: " & Exeption & vbCrLf & vbCrLf & "Der Entwickler entschuldigt sich für alle unanehmlichkeiten"
+        Bericht1.Text = Fehlerb
+    End Sub
+
+    Private Sub Programmfehler_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
+
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        ' The form stays disabled while the synchronous send runs, so the report cannot go out
+        ' twice. Only a failure re-enables it; success closes the form.
+        Me.Enabled = False
+        Senden()
+    End Sub
+    Public Sub Senden()
+        Try
+            Dim Nachricht = New MailMessage()
+            Nachricht.From = New MailAddress(Infos.SMTPMail)
+            Nachricht.To.Add("support@reports.example")
+
+            Nachricht.Subject = "Fehlerbericht-KeyManager"
+
+
+            Nachricht.Body = Date.Today & " Ein neuer Fehlerbericht wurde erstellt: " & Fehlerb
+            For Each anhang In anhänge
+                ' A missing or locked file throws here and goes to the Catch, so nothing is sent.
+                Nachricht.Attachments.Add(New Attachment(anhang))
+            Next
+
+            Thread.Sleep(200)
+            Dim Smtpput = New SmtpClient(Infos.SMTPServer)
+            Smtpput.Port = Infos.SMTPPort
+            Smtpput.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.E)
+            Smtpput.EnableSsl = True
+            Smtpput.Send(Nachricht)
+            MsgBox("Der Fehlerbericht wurde versendet! Wir danken ihnen dass sie uns dabei unterstützen das Programm weiter zu verbessern. Sollten die Probleme weiterhin bestehen kontaktieren sie bitte den Support ", 64 + 0, vbNullString)
+            Me.Close()
+        Catch ex As Exception
+            MessageBox.Show("Bei der Datenweiterleitung trat der Fehler '" & ex.Message & "' auf! Bitte Probiere es später erneut", "Support anfordern", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Enabled = True
+        End Try
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        Dim o As New OpenFileDialog
+        o.Title = "Wähle einen oder mehrere Screenhots oder Logs aus"
+        o.Multiselect = True
+        If o.ShowDialog = DialogResult.OK Then
+            For Each iz As String In o.FileNames
+                ' Paths are not checked for duplicates, so a file picked twice is attached twice.
+                ' A cancelled dialog leaves the list unchanged.
+                anhänge.Add(iz)
+            Next
+        End If
+        ' Setting the source to Nothing first forces a rebind, because assigning the same list
+        ' again would not show the added paths.
+        ListBox1.DataSource = Nothing
+        ListBox1.DataSource = anhänge
+    End Sub
+
+    Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
+
+    End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Me.DialogResult = DialogResult.Ignore
+        Me.Close()
+    End Sub
+
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        Me.DialogResult = DialogResult.Cancel
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,100 @@
+Imports System.Net.Mail
+Imports System.IO
+Module resetsperre
+    Public Sub load_token(User As String)
+        If Settings.Read_Setting(5, HS.AktUser.Text) = False Then
+            MsgBox("Für diesen Account werden keine Admintokens akzeptiert! ", vbExclamation)
+        Else
+            Dim Speicherort As New OpenFileDialog
+            Speicherort.Multiselect = False
+            Speicherort.Title = "Token auswählen"
+            Speicherort.ShowDialog()
+            If Not Speicherort.FileName = Nothing Then
+                If (Not resetkey(Speicherort.FileName, User)) Then MsgBox("Dieser Token ist nicht richtig! Benutze einen gültigen Token! ", vbCritical)
+            End If
+        End If
+    End Sub
+    Private Function resetkey(File As String, User As String) As Boolean
+        Try
+            If Not IO.Path.GetExtension(File) = ".INI" Then Return False
+            Dim RET As New System.Text.StringBuilder(1024)
+            INIRead.Lesen("Client", "Wert", "", RET, RET.Capacity, File)
+            Dim CLientUID As String = RET.ToString
+            RET.Clear()
+            INIRead.Lesen("Aussteller", "Wert", "", RET, RET.Capacity, File)
+            Dim AUS As String = RET.ToString
+            RET.Clear()
+            Dim MC As String = GetMD5FromString(User)
+            Dim AC As String = GetMD5FromString("Admin")
+            If CLientUID = MC And AUS = AC Then
+                Runfile(Get_Save_Path(User) & ".RUN")
+                INIsave.WritePrivateProfileString("Aussteller", "Wert", GetMD5FromString("Verbraucht"), File)
+                MsgBox("Account wurde entsperrt!", vbInformation)
+                Edit_Account(User)
+                Return True
+            Else
+                Return False
+            End If
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+    Public Sub resetpw(benutzer As String)
+        Try
+            Dim li As String() = get_SFrage_and_antowort(benutzer) 'Index 0 = frage, Index1 = antwort
+            Dim F As String = li(0)
+            Dim A As String = li(1)
+            Dim Antwort As String = GetMD5FromString(InputBox(F))
+            If Not Antwort = A Then
+                MsgBox("Zugriff verweigert, Antwort stimmt nicht überein!", vbCritical)
+                Exit Sub
+            End If
+            Dim r As String = RandomString(12)
+            Set_Passwort(benutzer, r)
+            Dim MI As New MailMessage
+            MI.From = New MailAddress(SMTPMail) 'Absender
+            MI.To.Add(Get_Email(benutzer)) 'Empfänger
+            MI.Subject = "Passwort Zurücksetzen -KeyManager"
+            MI.Body = "Ihr Passwort für den Benutzer: " & benutzer & " wurde am " & Now.ToShortDateString & " um " & Now.ToShortTimeString & " zurückgesetzt! Ihr neues Passwort lautet: " & r & vbNewLine & "Diese Email wurde automatisch versendet! Bitte antworten sie nicht auf diese Email"
+            Threading.Thread.Sleep(200)
+            Dim SMTP As New SmtpClient(SMTPServer)
+            SMTP.Port = SMTPPort
+            SMTP.Credentials = New System.Net.NetworkCredential(SMTPMail, E)
+            SMTP.EnableSsl = True
+            SMTP.Send(MI)
+            If Settings.Read_Setting(3, benutzer) = True Then
+                If Login.IS_Possible_to_open(benutzer) = False Then
+                    Runfile(Get_Save_Path(benutzer) & ".RUN")
+                    MsgBox("Account wurde entsperrt!", vbInformation)
+                End If
+            End If
+            MsgBox("Passwort wurde geändert! Das neue Passwort finden sie in ihrem Email-Postfach", MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox("Bei der Datenweiterleitung trat der Fehler '" & ex.Message & "' auf! Bitte Probiere es später erneut", vbCritical)
+            Exit Sub
+        End Try
+    End Sub
+    Public Sub updatepw(benutzer As String)
+        If Not HS.Try_Login() Then Exit Sub
+        Try
+            Dim Passwort As String = InputBox("Wie lautet ihr neues Passwort?", "Update Passwort")
+            If Passwort = Nothing Then Exit Sub
+            Set_Passwort(benutzer, Passwort)
+            Dim MI As New MailMessage
+            MI.From = New MailAddress(SMTPMail) 'Absender
+            MI.To.Add(Get_Email(benutzer)) 'Empfänger
+            MI.Subject = "Passwort Aktualisiert -KeyManager"
+            MI.Body = "Ihr Passwort für den Benutzer: " & benutzer & " wurde am " & Now.ToShortDateString & " um " & Now.ToShortTimeString & " geändert! Ihr neues Passwort lautet: " & Passwort & vbNewLine & "Diese Email wurde automatisch versendet! Bitte antworten sie nicht auf diese Email"
+            Threading.Thread.Sleep(200)
+            Dim SMTP As New SmtpClient(SMTPServer)
+            SMTP.Port = SMTPPort
+            SMTP.Credentials = New System.Net.NetworkCredential(SMTPMail, E)
+            SMTP.EnableSsl = True
+            SMTP.Send(MI)
+            MsgBox("Passwort wurde geändert!", vbInformation)
+        Catch ex As Exception
+            MsgBox("Bei der Datenweiterleitung per Email trat der Fehler '" & ex.Message & "' auf! Bitte Probiere es später erneut", vbCritical)
+            Exit Sub
+        End Try
+    End Sub
+End Module
