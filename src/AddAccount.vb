@@ -32,7 +32,7 @@ Public Class AddAccount
         ' Nothing, so nothing is copied.
         If Not File_To_Open.FileName = Nothing Then
             ' Overwrite is True, so a picture with the same file name in AccPic is replaced.
-            My.Computer.FileSystem.CopyFile(File_To_Open.FileName, Path + "/Ressourcen\AccPic\" + File_To_Open.SafeFileName, True)
+            My.Computer.FileSystem.CopyFile(File_To_Open.FileName, Path + "/Ressourcen/AccPic/" + File_To_Open.SafeFileName, True)
             SBild.Image = Image.FromFile(File_To_Open.FileName)
         End If
     End Sub

@@ -125,7 +125,7 @@ Module AddUser
         Dim retur As New Text.StringBuilder(1024)
         Lesen("SBild", "Wert", "", retur, retur.Capacity, Get_Save_Path(Benutzer))
         Dim fileNameExt As String = Decrypt(retur.ToString)
-        Return Path & "/Ressourcen\AccPic\" & fileNameExt
+        Return Path & "/Ressourcen/AccPic/" & fileNameExt
     End Function
     Private Function Get_SFrage(ByVal Benutzer As String) As String
 

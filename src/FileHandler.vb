@@ -117,11 +117,11 @@ Module FileHandler
 
         HS.Zugriff.Items.Clear()
         For Each Datei As String In Directory.GetFiles(Infos.Path & "/Account")
-            If Path.GetExtension(Datei) = ".INI" Then
-                If Path.GetFileNameWithoutExtension(Datei) = HS.AktUser.Text Then
-                    HS.Zugriff.Items.Add(Path.GetFileNameWithoutExtension(Datei), True)
+            If IO.Path.GetExtension(Datei) = ".INI" Then
+                If IO.Path.GetFileNameWithoutExtension(Datei) = HS.AktUser.Text Then
+                    HS.Zugriff.Items.Add(IO.Path.GetFileNameWithoutExtension(Datei), True)
                 Else
-                    HS.Zugriff.Items.Add(Path.GetFileNameWithoutExtension(Datei), False)
+                    HS.Zugriff.Items.Add(IO.Path.GetFileNameWithoutExtension(Datei), False)
                 End If
             End If
         Next
@@ -312,19 +312,19 @@ Module FileHandler
         Dim List() As String = Input.Split("|")
 
         For Each Datei As String In Directory.GetFiles(Infos.Path & "/Account")
-            If Path.GetExtension(Datei) = ".INI" Then
-                If List.Contains(Path.GetFileNameWithoutExtension(Datei)) Then
-                    HS.Zugriff.Items.Add(Path.GetFileNameWithoutExtension(Datei), True)
+            If IO.Path.GetExtension(Datei) = ".INI" Then
+                If List.Contains(IO.Path.GetFileNameWithoutExtension(Datei)) Then
+                    HS.Zugriff.Items.Add(IO.Path.GetFileNameWithoutExtension(Datei), True)
                 Else
-                    HS.Zugriff.Items.Add(Path.GetFileNameWithoutExtension(Datei), False)
+                    HS.Zugriff.Items.Add(IO.Path.GetFileNameWithoutExtension(Datei), False)
                 End If
             End If
         Next
     End Sub
 
     Private Sub Create_Folder(Pfad As String)
-        If My.Computer.FileSystem.DirectoryExists(Path.GetDirectoryName(Pfad)) = False Then
-            MkDir(Path.GetDirectoryName(Pfad))
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.GetDirectoryName(Pfad)) = False Then
+            MkDir(IO.Path.GetDirectoryName(Pfad))
         End If
     End Sub
 

@@ -55,8 +55,8 @@ Module GUITabelle
                 End If
             Next
         Else
-            If Benutzer = OBTARIX.AktUser.Text Then
-                If OBTARIX.Try_Login Then
+            If Benutzer = HS.AktUser.Text Then
+                If HS.Try_Login Then
                     For Each foundfile As String In Directory.GetFiles(Infos.Path & "/" & Get_User(Benutzer) & "/DB/")
                         If IO.Path.GetExtension(foundfile) = ".INI" Then
                             List_Einträge.Add(IO.Path.GetFileNameWithoutExtension(foundfile))
@@ -86,7 +86,7 @@ Module GUITabelle
         ' kick is true when login data already exists for this entry. It decides whether
         ' "Hinzufügen" or "Bearbeiten" is offered. Remove(0, 1) drops the leading "/" of the path,
         ' so "/Admin" gives the owner "Admin".
-        If LoginManager.Exist_Anmeldedata(name, OBTARIX.AktPfad.Text.Remove(0, 1)).Count = 0 Then
+        If LoginManager.Exist_Anmeldedata(name, HS.AktPfad.Text.Remove(0, 1)).Count = 0 Then
             kick = False
         Else
             kick = True
@@ -121,7 +121,7 @@ Module GUITabelle
             anmeldseite.Image = My.Resources.Contacts_40px
             context.Items.Add(anmeldseite)
             AddHandler anmeldseite.Click, Sub()
-                                              OBTARIX.Create_anmeldeseite(name)
+                                              HS.Create_anmeldeseite(name)
                                           End Sub
         End If
 
@@ -132,7 +132,7 @@ Module GUITabelle
             anmeldseite.Image = My.Resources.icons8_Edit_50px
             context.Items.Add(anmeldseite)
             AddHandler anmeldseite.Click, Sub()
-                                              OBTARIX.Edit_anmeldedata(name)
+                                              HS.Edit_anmeldedata(name)
                                           End Sub
         End If
 
@@ -141,7 +141,7 @@ Module GUITabelle
         delete.Image = My.Resources.Delete_40px
         context.Items.Add(delete)
         AddHandler delete.Click, Sub()
-                                     Delete_File(OBTARIX.AktPfad.Text.Remove(0, 1), name)
+                                     Delete_File(HS.AktPfad.Text.Remove(0, 1), name)
                                  End Sub
 
         Dim get_info As New ToolStripMenuItem()
@@ -151,11 +151,11 @@ Module GUITabelle
         AddHandler get_info.Click, Sub()
                                        'Informationen zu Datei anzeigen!
 
-                                       If Settings.Read_Setting(6, OBTARIX.AktUser.Text) = False Then
-                                           Get_Infos_Out(OBTARIX.AktPfad.Text.Remove(0, 1), name)
+                                       If Settings.Read_Setting(6, HS.AktUser.Text) = False Then
+                                           Get_Infos_Out(HS.AktPfad.Text.Remove(0, 1), name)
                                        Else
-                                           If OBTARIX.Try_Login Then
-                                               Get_Infos_Out(OBTARIX.AktPfad.Text.Remove(0, 1), name)
+                                           If HS.Try_Login Then
+                                               Get_Infos_Out(HS.AktPfad.Text.Remove(0, 1), name)
                                            End If
                                        End If
                                    End Sub
@@ -167,12 +167,12 @@ Module GUITabelle
         AddHandler print_item.Click, Sub()
                                          ' Printing needs two things: the shown owner must be the
                                          ' logged-in user, and Try_Login must succeed.
-                                         If OBTARIX.AktPfad.Text.Remove(0, 1) = OBTARIX.AktUser.Text Then
-                                             If OBTARIX.Try_Login Then
+                                         If HS.AktPfad.Text.Remove(0, 1) = HS.AktUser.Text Then
+                                             If HS.Try_Login Then
                                                  Print.Show()
                                              End If
                                          Else
-                                             MsgBox("Du versuchst einen Eintrag von " & OBTARIX.AktPfad.Text.Remove(0, 1) & " zu Drucken! Drucken ist nur als Besitzer möglich!", MsgBoxStyle.Critical)
+                                             MsgBox("Du versuchst einen Eintrag von " & HS.AktPfad.Text.Remove(0, 1) & " zu Drucken! Drucken ist nur als Besitzer möglich!", MsgBoxStyle.Critical)
                                          End If
                                      End Sub
 
@@ -186,12 +186,12 @@ Module GUITabelle
     Public Sub Open(ByVal name) 'Zustö sendet Namen
         ' At the root "/" the clicked name is an account, so it becomes the path and its entries
         ' are listed. Below the root the name is an entry, and reading it needs a login.
-        If OBTARIX.AktPfad.Text = "/" Then
-            OBTARIX.AktPfad.Text = "/" & name
+        If HS.AktPfad.Text = "/" Then
+            HS.AktPfad.Text = "/" & name
             Show_Einträge()
         Else
-            If OBTARIX.Try_Login Then
-                ReadFile(name, OBTARIX.AktPfad.Text.Remove(0, 1))
+            If HS.Try_Login Then
+                ReadFile(name, HS.AktPfad.Text.Remove(0, 1))
             End If
         End If
     End Sub
@@ -209,15 +209,15 @@ Module GUITabelle
     ''' </summary>
     Public Sub Load_Tabelle()
         ' The image list set here is replaced on every refresh by akt_tabelle.
-        Init_Views(OBTARIX.DB)
-        INI_Bild_anfang(OBTARIX.DB)
+        Init_Views(HS.DB)
+        INI_Bild_anfang(HS.DB)
     End Sub
 
     ''' <summary>
     ''' Aktualisieren der in der Tabelle angezeigten daten!
     ''' </summary>
     Public Sub akt_tabelle()
-        If OBTARIX.AktPfad.Text = "/" Then
+        If HS.AktPfad.Text = "/" Then
             Show_Accounts()
         Else
             Show_Einträge()
@@ -228,19 +228,19 @@ Module GUITabelle
     ''' Zeigt alle Vorhandenen Accounts an
     ''' </summary>
     Private Sub Show_Accounts()
-        OBTARIX.DB.Items.Clear()
+        HS.DB.Items.Clear()
 
         Dim Accounts As New List(Of String)
         Accounts.AddRange(Get_Accounts())
 
         ' Account rows always use image 0 of INI_Bild_anfang.
-        INI_Bild_anfang(OBTARIX.DB)
+        INI_Bild_anfang(HS.DB)
         For i = 0 To Accounts.Count - 1
-            OBTARIX.DB.Items.Add(Accounts.Item(i))
-            OBTARIX.DB.Items.Item(i).ImageIndex = 0
+            HS.DB.Items.Add(Accounts.Item(i))
+            HS.DB.Items.Item(i).ImageIndex = 0
         Next
 
-        OBTARIX.Status.Text = "Einträge gefunden: " & OBTARIX.DB.Items.Count
+        HS.Status.Text = "Einträge gefunden: " & HS.DB.Items.Count
     End Sub
 
     ''' <summary>
@@ -248,7 +248,7 @@ Module GUITabelle
     ''' </summary>
     ''' <param name="Suche">Suchstring nach der geucht wird!</param>
     Public Sub Show_Accounts_Suche(ByVal Suche As String)
-        OBTARIX.DB.Items.Clear()
+        HS.DB.Items.Clear()
 
         Dim Accounts As New List(Of String)
         Accounts.AddRange(Get_Accounts())
@@ -261,13 +261,13 @@ Module GUITabelle
             End If
         Next
 
-        INI_Bild_anfang(OBTARIX.DB)
+        INI_Bild_anfang(HS.DB)
         For i = 0 To Accounts_Suche.Count - 1
-            OBTARIX.DB.Items.Add(Accounts_Suche.Item(i))
-            OBTARIX.DB.Items.Item(i).ImageIndex = 0
+            HS.DB.Items.Add(Accounts_Suche.Item(i))
+            HS.DB.Items.Item(i).ImageIndex = 0
         Next
 
-        OBTARIX.Status.Text = "Einträge gefunden: " & OBTARIX.DB.Items.Count
+        HS.Status.Text = "Einträge gefunden: " & HS.DB.Items.Count
     End Sub
 
     ''' <summary>
@@ -275,10 +275,10 @@ Module GUITabelle
     ''' </summary>
     ''' <param name="Suche">Suchstring nach dem die Einträge durchsucht werden!</param>
     Public Sub Show_Einträge_Suche(ByVal Suche As String)
-        OBTARIX.DB.Items.Clear()
+        HS.DB.Items.Clear()
 
         Dim Einträge As New List(Of String)
-        Einträge.AddRange(Get_einträge(OBTARIX.AktPfad.Text.Remove(0, 1)))
+        Einträge.AddRange(Get_einträge(HS.AktPfad.Text.Remove(0, 1)))
         Dim Einträge_Suche As New List(Of String)
 
         For Each item As String In Einträge
@@ -289,13 +289,13 @@ Module GUITabelle
 
         ' The image list is built from the same filtered list and in the same order, so ImageIndex
         ' = i points at the icon of entry i. Both must always use one list.
-        INI_Bild_einträge(OBTARIX.DB, Einträge_Suche, OBTARIX.AktPfad.Text.Remove(0, 1))
+        INI_Bild_einträge(HS.DB, Einträge_Suche, HS.AktPfad.Text.Remove(0, 1))
         For i = 0 To Einträge_Suche.Count - 1
-            OBTARIX.DB.Items.Add(Einträge_Suche.Item(i))
-            OBTARIX.DB.Items.Item(i).ImageIndex = i
+            HS.DB.Items.Add(Einträge_Suche.Item(i))
+            HS.DB.Items.Item(i).ImageIndex = i
         Next
 
-        OBTARIX.Status.Text = "Einträge gefunden: " & OBTARIX.DB.Items.Count
+        HS.Status.Text = "Einträge gefunden: " & HS.DB.Items.Count
     End Sub
 
     ''' <summary>
@@ -303,34 +303,34 @@ Module GUITabelle
     ''' </summary>
     ''' <param name="Suche">Suchstring der im Link vorkommen muss!</param>
     Public Sub Show_Einträge_Suche_Link(ByVal Suche As String)
-        OBTARIX.DB.Items.Clear()
+        HS.DB.Items.Clear()
         ' A link search always switches the view to the logged-in user's own entries, whatever
         ' path was shown before.
-        OBTARIX.AktPfad.Text = "/" & OBTARIX.AktUser.Text
+        HS.AktPfad.Text = "/" & HS.AktUser.Text
 
         Dim Einträge As New List(Of String)
-        Einträge.AddRange(Get_einträge(OBTARIX.AktUser.Text))
+        Einträge.AddRange(Get_einträge(HS.AktUser.Text))
         Dim Einträge_Suche As New List(Of String)
 
         For Each item As String In Einträge
             ' The match is on the entry's link, not its name. It is case-sensitive.
-            If Get_Link(item, OBTARIX.AktUser.Text).ToString.Contains(Suche) Then
+            If Get_Link(item, HS.AktUser.Text).ToString.Contains(Suche) Then
                 Einträge_Suche.Add(item)
             End If
         Next
 
-        INI_Bild_einträge(OBTARIX.DB, Einträge_Suche, OBTARIX.AktUser.Text)
+        INI_Bild_einträge(HS.DB, Einträge_Suche, HS.AktUser.Text)
         For i = 0 To Einträge_Suche.Count - 1
-            OBTARIX.DB.Items.Add(Einträge_Suche.Item(i))
-            OBTARIX.DB.Items.Item(i).ImageIndex = i
+            HS.DB.Items.Add(Einträge_Suche.Item(i))
+            HS.DB.Items.Item(i).ImageIndex = i
         Next
 
-        OBTARIX.Status.Text = "Einträge gefunden: " & OBTARIX.DB.Items.Count
+        HS.Status.Text = "Einträge gefunden: " & HS.DB.Items.Count
         ' The first match is opened right away. Any error from Open, such as a failed read, is
         ' swallowed, so the list stays visible.
-        If OBTARIX.DB.Items.Count > 0 Then
+        If HS.DB.Items.Count > 0 Then
             Try
-                Open(OBTARIX.DB.Items.Item(0).Text)
+                Open(HS.DB.Items.Item(0).Text)
             Catch ex As Exception
 
             End Try
@@ -341,18 +341,18 @@ Module GUITabelle
     ''' Zeigt alle für den momentanen Benutzer verfügbaren Anmeldeinformationen an!
     ''' </summary>
     Private Sub Show_Einträge()
-        OBTARIX.DB.Items.Clear()
+        HS.DB.Items.Clear()
 
         Dim Einträge As New List(Of String)
-        Einträge.AddRange(Get_einträge(OBTARIX.AktPfad.Text.Remove(0, 1)))
+        Einträge.AddRange(Get_einträge(HS.AktPfad.Text.Remove(0, 1)))
 
-        INI_Bild_einträge(OBTARIX.DB, Einträge, OBTARIX.AktPfad.Text.Remove(0, 1))
+        INI_Bild_einträge(HS.DB, Einträge, HS.AktPfad.Text.Remove(0, 1))
         For i = 0 To Einträge.Count - 1
-            OBTARIX.DB.Items.Add(Einträge.Item(i))
-            OBTARIX.DB.Items.Item(i).ImageIndex = i
+            HS.DB.Items.Add(Einträge.Item(i))
+            HS.DB.Items.Item(i).ImageIndex = i
         Next
 
-        OBTARIX.Status.Text = "Einträge gefunden: " & OBTARIX.DB.Items.Count
+        HS.Status.Text = "Einträge gefunden: " & HS.DB.Items.Count
     End Sub
 
     ''' <summary>

@@ -51,7 +51,7 @@ Partial Public Class HS
         If My.Settings.StartSQL = True Then
             SQLServer.readout()
             If SQLServer.Is_possible = True Then
-                STart(SQLServer.Loginadresse.Text, SQLServer.Datenbank.Text, SQLServer.LoginName.Text, SQLServer.Loginpasswort.Text, SQLServer.ServerPort.Text)
+                SQLHandler.STart(SQLServer.Loginadresse.Text, SQLServer.Datenbank.Text, SQLServer.LoginName.Text, SQLServer.Loginpasswort.Text, SQLServer.ServerPort.Text)
                 Akt_All()
             End If
         End If
@@ -303,6 +303,27 @@ Partial Public Class HS
         AddHandler admintoken.Click, AddressOf token_login
         ContextMenüS.Show(AktUser, AktUser.Location)
 
+    End Sub
+    Private Sub Change_user(sender As Object, e As EventArgs)
+        Select_App_User()
+    End Sub
+    Private Sub Edit_user(sender As Object, e As EventArgs)
+        If Try_Login() Then AddUser.Edit_Account(AktUser.Text)
+    End Sub
+    Private Sub Delete_user(sender As Object, e As EventArgs)
+        AddUser.Delete(AktUser.Text)
+    End Sub
+    Private Sub Lock_user(sender As Object, e As EventArgs)
+        AddUser.Sperren(AktUser.Text)
+    End Sub
+    Private Sub Password_change(sender As Object, e As EventArgs)
+        resetsperre.updatepw(AktUser.Text)
+    End Sub
+    Private Sub Password_forget(sender As Object, e As EventArgs)
+        resetsperre.resetpw(AktUser.Text)
+    End Sub
+    Private Sub token_login(sender As Object, e As EventArgs)
+        resetsperre.load_token(AktUser.Text)
     End Sub
     Private Sub ServerStartenbtn_Click(sender As Object, e As EventArgs) Handles ServerStartenbtn.Click
 

@@ -224,12 +224,12 @@ Partial Public Class HS
         mbrowser.Load_Eintrag(My.Settings.Standarthome)
     End Sub
 
-    Private Sub ToolStripMenuItem19_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem19_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem19.Click
         Dim mstarthelp As New Starthilfe
         mstarthelp.Show()
     End Sub
 
-    Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem20.Click
         'Selected Index and Active User
         If DB.SelectedIndices.Count = 0 Or AktPfad.Text = "/" Then
             MsgBox("Bitte wählen sie erst einen Eintrag in der Tabelle!", MsgBoxStyle.Exclamation)
@@ -252,15 +252,15 @@ Partial Public Class HS
         End If
     End Sub
 #Region "Hilfe"
-    Private Sub HilfeToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HilfeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HilfeToolStripMenuItem.Click
         Process.Start("https://wiki.vendor-site.example/Wiki/KeyManager_Wiki.html")
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Process.Start("https://wiki.vendor-site.example/Wiki/KeyManager_Wiki.html")
     End Sub
 
-    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Process.Start("https://wiki.vendor-site.example/Wiki/KeyManager_Wiki.html")
     End Sub
 #End Region

@@ -37,7 +37,7 @@ Partial Public Class HS
 
         CreateBrowserKey(False)
         Get_Parameter()
-        abrunden(PictureBox1, 0, 0, PictureBox1.Width, PictureBox1.Height, 35)
+        Abrunden.abrunden(PictureBox1, 0, 0, PictureBox1.Width, PictureBox1.Height, 35)
 
         Create_Folders()
         Load_Tabelle()

@@ -52,8 +52,9 @@ Public NotInheritable Class Hotkey
     End Property
 
     Sub New()
-        ' The Value setter registers against Handle, so the window must exist first.
-        CreateHandle(New CreateParams)
+        ' The Value setter registers against Handle, so the window must exist first. Mono's X11
+        ' driver needs a caption, even an empty one.
+        CreateHandle(New CreateParams With {.Caption = ""})
 
     End Sub
 

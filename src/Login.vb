@@ -1,5 +1,7 @@
 Partial Public Class Login
     Private SBilder As New List(Of String)
+    ' The saved login outlives each dialog, since every Try_Login makes a new one.
+    Private Shared Akt_Save_PW, Akt_Save_SAntwort, Akt_save_SBild, Akt_save_User As String
     Private Sub Login_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim AktBenutzer As String = HS.AktUser.Text
         Titel.Text = "Sind sie " & AktBenutzer & "?"
@@ -119,7 +121,7 @@ Partial Public Class Login
         If Not My.Computer.FileSystem.FileExists(Get_Save_Path(Benutzer)) Then
             Is_Check_Possible = False
         ElseIf SelectedPic.Text <> "0" Then
-            If Not My.Computer.FileSystem.FileExists(Path & "/Ressourcen\AccPic\" & SelectedPic.Text) Then
+            If Not My.Computer.FileSystem.FileExists(Path & "/Ressourcen/AccPic/" & SelectedPic.Text) Then
                 Is_Check_Possible = False
             Else
                 Is_Check_Possible = True
@@ -184,7 +186,7 @@ Partial Public Class Login
 
     Private Sub Set_Bild(Control As PictureBox, index As Integer)
         Dim ImageName As String = SBilder(index)
-        Control.Image = Drawing.Image.FromFile(Path & "/Ressourcen\AccPic\" & ImageName)
+        Control.Image = Drawing.Image.FromFile(Path & "/Ressourcen/AccPic/" & ImageName)
     End Sub
 
     Private Sub Set_Bilder(gewaehltesBild As String)

@@ -1,7 +1,7 @@
 Module SBild
     Public Function Get_Bilder() As List(Of String)
         Dim DT As New List(Of String)
-        For Each item In IO.Directory.GetFiles(Path & "/Ressourcen\AccPic")
+        For Each item In IO.Directory.GetFiles(Path & "/Ressourcen/AccPic")
             DT.Add(item)
         Next
         Return DT
