@@ -1,0 +1,121 @@
+Imports System.Reflection
+Imports KeyManager.My
+
+''' <summary>
+''' What the tests share: a fresh data folder for each test and answers to the program's dialogs.
+''' </summary>
+Friend Module Hilfe
+    Private WithEvents Uhr As New Timer With {.Interval = 100}
+    Private ReadOnly Antworten As New Queue(Of Action(Of Form))
+    ''' <summary>
+    ''' The text of each dialog answered, in order.
+    ''' </summary>
+    Public ReadOnly Gesehen As New List(Of String)
+
+    Public ReadOnly Ja As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
+    Public ReadOnly Nein As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.No
+    Public ReadOnly OK As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.OK
+
+    Public ReadOnly Property Haupt As KeyManager.HS
+        Get
+            Return MyProject.Forms.HS
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Points the program at a new data folder holding the security pictures, and resets the
+    ''' settings a test may have changed.
+    ''' </summary>
+    Public Function Neuer_Ordner() As String
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            f.Dispose()
+        Next
+        Antworten.Clear()
+        Gesehen.Clear()
+        Dim Ordner As String = IO.Path.Combine(IO.Path.GetTempPath, "km_" & Guid.NewGuid.ToString("N"))
+        FileIO.FileSystem.CopyDirectory(IO.Path.Combine(TestContext.CurrentContext.TestDirectory, "Ressourcen"), Ordner & "/Ressourcen")
+        KeyManager.Infos.Path = Ordner
+        MySettings.Default.Einführung = True
+        MySettings.Default.Starthilfe = False
+        MySettings.Default.StartSQL = False
+        Uhr.Start()
+        Return Ordner
+    End Function
+
+    ''' <summary>
+    ''' Queues the answers to the next modal dialogs; a dialog that finds no answer is cancelled and
+    ''' noted as "UNERWARTET".
+    ''' </summary>
+    Public Sub Antworte(ParamArray Schritte() As Action(Of Form))
+        For Each Schritt In Schritte
+            Antworten.Enqueue(Schritt)
+        Next
+    End Sub
+
+    Private Sub Uhr_Tick(sender As Object, e As EventArgs) Handles Uhr.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If f.Visible AndAlso f.Modal Then
+                Dim Feld As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Gesehen.Add(f.Text & ": " & If(Feld IsNot Nothing, Feld.GetValue(f), ""))
+                If Antworten.Count = 0 Then
+                    Gesehen.Add("UNERWARTET")
+                    f.DialogResult = DialogResult.Cancel
+                Else
+                    Antworten.Dequeue()(f)
+                End If
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Waits until the queued answers are used up (or five seconds).
+    ''' </summary>
+    Public Sub Warten()
+        Dim Ende As Date = Now.AddSeconds(5)
+        While Antworten.Count > 0 AndAlso Now < Ende
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the login dialog with password, picture and security answer.
+    ''' </summary>
+    Public Function Anmelden(Passwort As String, Bild As String, Antwort As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim Login As KeyManager.Login = f
+                   Login.Loginpasswort.Text = Passwort
+                   Login.SelectedPic.Text = Bild
+                   Login.SAntwort.Text = Antwort
+                   Login.StartLogin.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Creates an account the way the "+Nutzer" form does and makes it the current user; returns
+    ''' the security picture chosen for it.
+    ''' </summary>
+    Public Function Konto_anlegen(Name As String, Passwort As String, Antwort As String) As String
+        KeyManager.AddUser.Run_Site()
+        Dim Formular = MyProject.Forms.AddAccount
+        Dim Bild As String = Formular.Zahl.Text
+        Formular.Benutzernamen.Text = Name
+        Formular.Passwort.Text = Passwort
+        Formular.SFrage.Text = "Lieblingsfarbe?"
+        Formular.SAntwort.Text = Antwort
+        Formular.Email.Text = Name & "@localhost"
+        Antworte(OK)
+        Formular.Login_Login.PerformClick()
+        Warten()
+        Haupt.AktUser.Text = Name
+        Return Bild
+    End Function
+
+    Public Function Lesen(Section As String, Datei As String) As String
+        Dim Wert As New Text.StringBuilder(1024)
+        KeyManager.INIRead.Lesen(Section, "Wert", "", Wert, Wert.Capacity, Datei)
+        Return Wert.ToString
+    End Function
+End Module
