@@ -52,17 +52,29 @@ Friend Module Hilfe
         Next
     End Sub
 
+    Private Beschäftigt As Boolean
+
+    ''' <summary>
+    ''' Answers the newest open modal dialog. The answer is posted, so that the timer keeps ticking
+    ''' for the dialogs it opens in turn.
+    ''' </summary>
     Private Sub Uhr_Tick(sender As Object, e As EventArgs) Handles Uhr.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If f.Visible AndAlso f.Modal Then
+        If Beschäftigt Then Exit Sub
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
+            If f.Visible AndAlso f.Modal AndAlso f.DialogResult = DialogResult.None Then
                 Dim Feld As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Gesehen.Add(f.Text & ": " & If(Feld IsNot Nothing, Feld.GetValue(f), ""))
+                Dim Schritt As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.Cancel
                 If Antworten.Count = 0 Then
                     Gesehen.Add("UNERWARTET")
-                    f.DialogResult = DialogResult.Cancel
                 Else
-                    Antworten.Dequeue()(f)
+                    Schritt = Antworten.Dequeue()
                 End If
+                Beschäftigt = True
+                f.BeginInvoke(Sub()
+                                  Beschäftigt = False
+                                  Schritt(f)
+                              End Sub)
                 Exit Sub
             End If
         Next
@@ -73,7 +85,7 @@ Friend Module Hilfe
     ''' </summary>
     Public Sub Warten()
         Dim Ende As Date = Now.AddSeconds(5)
-        While Antworten.Count > 0 AndAlso Now < Ende
+        While (Antworten.Count > 0 Or Beschäftigt) AndAlso Now < Ende
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End While
@@ -117,5 +129,36 @@ Friend Module Hilfe
         Dim Wert As New Text.StringBuilder(1024)
         KeyManager.INIRead.Lesen(Section, "Wert", "", Wert, Wert.Capacity, Datei)
         Return Wert.ToString
+    End Function
+End Module
+
+Friend Module Dialoghilfe
+    Public Iterator Function Alle(Steuerelement As Control) As IEnumerable(Of Control)
+        For Each Kind As Control In Steuerelement.Controls
+            Yield Kind
+            For Each Enkel In Alle(Kind)
+                Yield Enkel
+            Next
+        Next
+    End Function
+
+    ''' <summary>
+    ''' Types Text into an InputBox and confirms it.
+    ''' </summary>
+    Public Function Eingabe(Text As String) As Action(Of Form)
+        Return Sub(f)
+                   Alle(f).OfType(Of TextBox).First.Text = Text
+                   f.DialogResult = DialogResult.OK
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Picks a file in a file dialog.
+    ''' </summary>
+    Public Function Datei_wählen(Pfad As String) As Action(Of Form)
+        Return Sub(f)
+                   Alle(f).OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Pfad
+                   Alle(f).OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+               End Sub
     End Function
 End Module
