@@ -162,3 +162,30 @@ Friend Module Dialoghilfe
                End Sub
     End Function
 End Module
+
+Friend Module Eintraghilfe
+    Public ReadOnly Abbrechen As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
+
+    ''' <summary>
+    ''' Fills the entry panel of a new entry the way "Neuer Eintrag Hinzufügen" opens it, and
+    ''' saves it with "Speichern".
+    ''' </summary>
+    Public Sub Eintrag_anlegen(Name As String, Ort As String, Passwort As String)
+        Antworte(Abbrechen)
+        Haupt.Add_eintrag()
+        Warten()
+        Haupt.Bezeichnung.Text = Name
+        Haupt.Benutzername.Text = "nutzer_" & Name
+        Haupt.Email.Text = Name & "@localhost"
+        Haupt.Ort.Text = Ort
+        Haupt.Passwort.Text = Passwort
+        Haupt.Infostxb.Text = "Notiz zu " & Name
+        Antworte(OK)
+        Haupt.Button6.PerformClick()
+        Warten()
+    End Sub
+
+    Public Function Tabelle() As String()
+        Return Haupt.DB.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
+    End Function
+End Module
