@@ -1,0 +1,73 @@
+Imports System.Threading
+Imports KeyManager.My
+Imports MySql.Data.MySqlClient
+
+''' <summary>
+''' J26 against the MariaDB that .ci/run starts: database keymanager_test, user km on 127.0.0.1.
+''' </summary>
+<TestFixture, Apartment(ApartmentState.STA)>
+Public Class ServerTests
+    Private Const Verbindung As String = "Server=127.0.0.1;Port=3306;Database=keymanager_test;Uid=km;Pwd=km-pass"
+
+    Private Function Abfrage(Sql As String, ParamArray Werte() As String) As String
+        Using Con As New MySqlConnection(Verbindung)
+            Con.Open()
+            Dim Befehl As New MySqlCommand(Sql, Con)
+            For i = 0 To Werte.Length - 1
+                Befehl.Parameters.AddWithValue("@p" & i, Werte(i))
+            Next
+            Return Convert.ToString(Befehl.ExecuteScalar())
+        End Using
+    End Function
+
+    <Test>
+    Public Sub J26_Verbinden_und_Abgleich_in_beide_Richtungen()
+        Abfrage("DROP TABLE IF EXISTS nutzer, Einträge")
+        Dim Erster As String = Neuer_Ordner()
+        Haupt.Show()
+        Warten()
+        Dim Bild As String = Konto_anlegen("anna", "Geheim1!", "blau")
+        Eintrag_anlegen("Mail", "http://localhost:1/login", "Pässwort1")
+        Try
+            Haupt.Server.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Haupt.Server, {EventArgs.Empty})
+            Dim Form = MyProject.Forms.SQLServer
+            Form.Loginadresse.Text = "127.0.0.1"
+            Form.ServerPort.Text = "3306"
+            Form.Datenbank.Text = "keymanager_test"
+            Form.LoginName.Text = "km"
+            Form.Loginpasswort.Text = "km-pass"
+            Antworte(OK, Ja)
+            Form.Login_Login.PerformClick()
+            Warten()
+            StringAssert.Contains("Server Verbindung hergestellt", Gesehen(Gesehen.Count - 2))
+            Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Geheim1!"), Abfrage("SELECT Passwort FROM nutzer WHERE Username = @p0", "anna"))
+            Assert.AreEqual("http://localhost:1/login", Abfrage("SELECT Ort FROM Einträge WHERE Owner = @p0 AND Name = @p1", "anna", "Mail"))
+            Assert.AreEqual(KeyManager.Verschlüsseln.Encrypt("km"), Lesen("UserID", Erster & "/Ressourcen/SQL.INI"))
+
+            ' Saving an entry the server holds updates the server copy.
+            Haupt.Panel2.Visible = True
+            Haupt.Passwort.Text = "Neu!"
+            Antworte(OK, OK)
+            Haupt.Button6.PerformClick()
+            Warten()
+            Assert.AreEqual(KeyManager.Verschlüsseln.Encrypt("Neu!"), Abfrage("SELECT Passwort FROM Einträge WHERE Name = @p0", "Mail"))
+
+            ' A second computer with the stored connection and StartSQL on fetches both at start.
+            Antworte(OK)
+            Form.Button1.PerformClick()
+            Warten()
+            Dim Zweiter As String = Neuer_Ordner()
+            IO.File.Copy(Erster & "/Ressourcen/SQL.INI", Zweiter & "/Ressourcen/SQL.INI")
+            MySettings.Default.StartSQL = True
+            Antworte(OK)
+            Haupt.Show()
+            Warten()
+            CollectionAssert.AreEqual({"anna"}, Tabelle)
+            Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Geheim1!"), Lesen("Passwort", Zweiter & "/Account/anna.INI"))
+            Assert.AreEqual(KeyManager.Verschlüsseln.Encrypt("Neu!"), Lesen("Passwort", Zweiter & "/Einträge/anna/DB/Mail.INI"))
+        Finally
+            KeyManager.SQLHandler.Deconnect()
+            Warten()
+        End Try
+    End Sub
+End Class
