@@ -122,6 +122,39 @@ Public Class KontoTests
         Assert.IsFalse(IO.File.Exists(Ordner & "/Account/anna.INI"))
     End Sub
 
+    <Test>
+    Public Sub J7_Passwort_vergessen_fragt_die_Sicherheitsfrage()
+        Dim Ordner As String = Neuer_Ordner()
+        Konto_anlegen("anna", "Geheim1!", "blau")
+        Antworte(Eingabe("rot"), OK)
+        Menüpunkt("Password_forget")
+        StringAssert.Contains("Antwort stimmt nicht", Gesehen.Last)
+        Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Geheim1!"), Lesen("Passwort", Ordner & "/Account/anna.INI"))
+        ' Right answer: a new random password is set, then mailed (no mail server here).
+        Antworte(Eingabe("blau"), OK, OK)
+        Menüpunkt("Password_forget")
+        Assert.AreNotEqual(KeyManager.Verschlüsseln.GetMD5FromString("Geheim1!"), Lesen("Passwort", Ordner & "/Account/anna.INI"))
+        StringAssert.Contains("Datenweiterleitung", Gesehen.Last)
+    End Sub
+
+    <Test>
+    Public Sub J4_Virtuelle_Tastatur_schreibt_ins_Feld()
+        Neuer_Ordner()
+        KeyManager.AddUser.Run_Site()
+        Dim Formular = MyProject.Forms.AddAccount
+        Formular.PictureBox17.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Formular.PictureBox17, {EventArgs.Empty})
+        Dim Tastatur = Application.OpenForms.OfType(Of KeyManager.VTastatur).Single
+        Dim Taste = Function(t As String) Alle(Tastatur).OfType(Of Button).First(Function(b) b.Text = t)
+        Taste("a").PerformClick()
+        Tastatur.Umschalt.Checked = True
+        Taste("B").PerformClick()
+        Taste("7").PerformClick()
+        Tastatur.Leertaste.PerformClick()
+        Taste("!").PerformClick()
+        Tastatur.Rücktaste.PerformClick()
+        Assert.AreEqual("aB7 ", Formular.Passwort.Text)
+    End Sub
+
     Private Sub Menüpunkt(Name As String)
         Haupt.GetType.GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Haupt, {Nothing, EventArgs.Empty})
         Warten()

@@ -15,5 +15,6 @@ Public Class StartTests
         Assert.AreEqual("Einträge gefunden: 1", Haupt.Status.Text)
         StringAssert.StartsWith("Version 1.0.0", Haupt.Version.Text)
         CollectionAssert.IsEmpty(Gesehen)
+        StringAssert.Contains("Arguments=-INIBrowser", IO.File.ReadAllText(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "/Safe Key Browser.lnk"))
     End Sub
 End Class
