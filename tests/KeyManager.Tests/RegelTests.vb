@@ -84,6 +84,28 @@ Public Class RegelTests
     End Sub
 
     <Test>
+    Public Sub J24_Support_sendet_die_Nachricht_an_den_Support()
+        Dim Vorher As Integer = MySettings.Default.SMTPPort
+        Using Server As New Postserver
+            MySettings.Default.SMTPPort = Server.Port
+            Try
+                MyProject.Forms.HS.ToolStripMenuItem14.PerformClick()
+                Dim Form = MyProject.Forms.Support
+                Form.Antwortadresse.Text = "anna@localhost"
+                Form.Nachrichtentext.Text = "Wie drucke ich?"
+                Antworte(OK)
+                Form.Senden.PerformClick()
+                Warten()
+                StringAssert.Contains("an den Support versendet", Gesehen.Last)
+                StringAssert.Contains("To: support@reports.example", Server.Post.Single)
+                StringAssert.Contains("Wie drucke ich?", Server.Text)
+            Finally
+                MySettings.Default.SMTPPort = Vorher
+            End Try
+        End Using
+    End Sub
+
+    <Test>
     Public Sub J28_Fehlerbericht_zeigt_den_Fehler_und_Weiter_macht_weiter()
         Dim Bericht = MyProject.Forms.Handler_Of_App_errors
         Bericht.showerror("Kaputt", "Modul", "Quelle", "Daten")
