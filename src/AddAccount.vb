@@ -34,6 +34,7 @@ Public Class AddAccount
             ' Overwrite is True, so a picture with the same file name in AccPic is replaced.
             My.Computer.FileSystem.CopyFile(File_To_Open.FileName, Path + "/Ressourcen/AccPic/" + File_To_Open.SafeFileName, True)
             SBild.Image = Image.FromFile(File_To_Open.FileName)
+            Zahl.Text = File_To_Open.SafeFileName
         End If
     End Sub
 

@@ -42,8 +42,11 @@ Public Class Browser
     Private Sub Seite_ausfüllen()
         If WebBrowser1.Document Is Nothing Then Exit Sub
         Dim Benutzer As String = HS.AktUser.Text
+        Dim Seite, Ort As Uri
+        Uri.TryCreate(Adressleiste.Text, UriKind.Absolute, Seite)
         For Each Name As String In GUITabelle.Get_einträge(Benutzer)
-            If FileHandler.Get_Link(Name, Benutzer) = Adressleiste.Text AndAlso FileHandler.Has_Rights_To_Read(Verschlüsseln.Decrypt(get_data(Benutzer, "Zugriff", Name))) Then
+            ' Compared as addresses: "https://example.org" is the page "https://example.org/".
+            If Uri.TryCreate(FileHandler.Get_Link(Name, Benutzer), UriKind.Absolute, Ort) AndAlso Ort = Seite AndAlso FileHandler.Has_Rights_To_Read(Verschlüsseln.Decrypt(get_data(Benutzer, "Zugriff", Name))) Then
                 For Each Art As String In {"Passwort", "Benutzername", "Email", "Infos"}
                     Dim Feld As String = get_data(Benutzer, "AM" & Art, Name)
                     If Feld <> Nothing AndAlso WebBrowser1.Document.GetElementById(Feld) IsNot Nothing Then

@@ -429,6 +429,7 @@ Email varchar(255)
         INIsave.WritePrivateProfileString("SFrage", "Wert", Infos(2), Pfad)
         INIsave.WritePrivateProfileString("Santwort", "Wert", Infos(3), Pfad)
         INIsave.WritePrivateProfileString("SBild", "Wert", Infos(4), Pfad)
+        INIsave.WritePrivateProfileString("Email", "Wert", Infos(5), Pfad)
         If Is_Banned(Benutzer) = "false" Then
             Runfile(Pfad & ".RUN")
         Else

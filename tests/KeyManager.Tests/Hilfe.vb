@@ -107,11 +107,16 @@ Friend Module Hilfe
 
     ''' <summary>
     ''' Creates an account the way the "+Nutzer" form does and makes it the current user; returns
-    ''' the security picture chosen for it.
+    ''' the security picture chosen for it (the random one, or Eigenes_Bild through "Bild wählen").
     ''' </summary>
-    Public Function Konto_anlegen(Name As String, Passwort As String, Antwort As String) As String
+    Public Function Konto_anlegen(Name As String, Passwort As String, Antwort As String, Optional Eigenes_Bild As String = Nothing) As String
         KeyManager.AddUser.Run_Site()
         Dim Formular = MyProject.Forms.AddAccount
+        If Eigenes_Bild IsNot Nothing Then
+            Antworte(Datei_wählen(Eigenes_Bild))
+            Formular.Button1.PerformClick()
+            Warten()
+        End If
         Dim Bild As String = Formular.Zahl.Text
         Formular.Benutzernamen.Text = Name
         Formular.Passwort.Text = Passwort

@@ -19,6 +19,16 @@ Public Class KontoTests
     End Sub
 
     <Test>
+    Public Sub J4_Eigenes_Bild_wird_zum_Sicherheitsbild()
+        Dim Ordner As String = Neuer_Ordner()
+        IO.File.Copy(Ordner & "/Ressourcen/AccPic/Bild1.png", Ordner & "/Mein Bild.png")
+        Konto_anlegen("carl", "Geheim1!", "blau", Ordner & "/Mein Bild.png")
+        Assert.That(IO.File.Exists(Ordner & "/Ressourcen/AccPic/Mein Bild.png"))
+        Antworte(Anmelden("Geheim1!", "Mein Bild.png", "blau"))
+        Assert.IsTrue(Haupt.Try_Login())
+    End Sub
+
+    <Test>
     Public Sub J4_Leere_Felder_werden_abgelehnt()
         Dim Ordner As String = Neuer_Ordner()
         KeyManager.AddUser.Run_Site()

@@ -64,6 +64,7 @@ Public Class ServerTests
             Warten()
             CollectionAssert.AreEqual({"anna"}, Tabelle)
             Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Geheim1!"), Lesen("Passwort", Zweiter & "/Account/anna.INI"))
+            Assert.AreEqual(KeyManager.Verschlüsseln.Encrypt("anna@localhost"), Lesen("Email", Zweiter & "/Account/anna.INI"))
             Assert.AreEqual(KeyManager.Verschlüsseln.Encrypt("Neu!"), Lesen("Passwort", Zweiter & "/Einträge/anna/DB/Mail.INI"))
         Finally
             KeyManager.SQLHandler.Deconnect()
