@@ -82,6 +82,6 @@ Public Class AddAccount
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        System.Diagnostics.Process.Start("https://keymanager-help.example/Wiki/KeyManager_Wiki.html")
+        Adresse_öffnen("https://keymanager-help.example/Wiki/KeyManager_Wiki.html")
     End Sub
 End Class

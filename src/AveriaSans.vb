@@ -10,7 +10,13 @@ Module AveriaSans
             If _SF Is Nothing Then
                 LoadFont()
             End If
-            Return New Font(_SF.Families(0), Size, style)
+            ' A font of the family installed on the system is used where there is one: Mono's
+            ' libgdiplus draws a PrivateFontCollection's fonts as boxes.
+            Dim Familie As FontFamily = _SF.Families(0)
+            For Each Installiert As FontFamily In New InstalledFontCollection().Families
+                If Installiert.Name = Familie.Name Then Familie = Installiert
+            Next
+            Return New Font(Familie, Size, style)
         End Get
     End Property
 

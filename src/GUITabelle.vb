@@ -6,7 +6,10 @@ Module GUITabelle
     ''' </summary>
     ''' <param name="Target">The ListView to initialize the properties for</param>
     Private Sub Init_Views(ByVal Target As ListView)
-        Target.HotTracking = True
+        ' What HotTracking sets, without it: Mono's ListView keeps the hot row when the items are
+        ' replaced and then reads past the end of the new ones at the next mouse move.
+        Target.HoverSelection = True
+        Target.Activation = ItemActivation.OneClick
         Target.MultiSelect = False
         Target.FullRowSelect = True
         Target.HideSelection = True

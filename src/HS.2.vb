@@ -401,7 +401,7 @@ Partial Public Class HS
     End Sub
 
     Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem6.Click
-        Process.Start("https://wiki.example/Wiki/KeyManager_Wiki.html")
+        Adresse_öffnen("https://wiki.example/Wiki/KeyManager_Wiki.html")
     End Sub
 
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged

@@ -34,7 +34,7 @@ Partial Public Class HS
     ''' Öffnet den Browser mit der Update-Seite
     ''' </summary>
     Private Sub Update_Click(sender As Object, e As EventArgs) Handles Update.Click
-        Process.Start("http://vendor-site.example")
+        Adresse_öffnen("http://vendor-site.example")
     End Sub
 
 
@@ -253,15 +253,15 @@ Partial Public Class HS
     End Sub
 #Region "Hilfe"
     Private Sub HilfeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HilfeToolStripMenuItem.Click
-        Process.Start("https://wiki.vendor-site.example/Wiki/KeyManager_Wiki.html")
+        Adresse_öffnen("https://wiki.vendor-site.example/Wiki/KeyManager_Wiki.html")
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Process.Start("https://wiki.vendor-site.example/Wiki/KeyManager_Wiki.html")
+        Adresse_öffnen("https://wiki.vendor-site.example/Wiki/KeyManager_Wiki.html")
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        Process.Start("https://wiki.vendor-site.example/Wiki/KeyManager_Wiki.html")
+        Adresse_öffnen("https://wiki.vendor-site.example/Wiki/KeyManager_Wiki.html")
     End Sub
 #End Region
 

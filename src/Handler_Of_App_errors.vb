@@ -69,10 +69,9 @@ Public Class Handler_Of_App_errors
                 anhänge.Add(iz)
             Next
         End If
-        ' Setting the source to Nothing first forces a rebind, because assigning the same list
-        ' again would not show the added paths.
-        ListBox1.DataSource = Nothing
-        ListBox1.DataSource = anhänge
+        ' Filled item by item: a ListBox with SelectionMode None takes no DataSource under Mono.
+        ListBox1.Items.Clear()
+        ListBox1.Items.AddRange(anhänge.ToArray)
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged

@@ -378,7 +378,7 @@ Public Class LoginManager
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        System.Diagnostics.Process.Start("https://wiki.example/Wiki/KeyManager_Wiki.html")
+        Adresse_öffnen("https://wiki.example/Wiki/KeyManager_Wiki.html")
     End Sub
     ''' <summary>
     ''' Fields that were never marked are copied to HS as Nothing.

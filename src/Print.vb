@@ -94,7 +94,9 @@ Public Class Print
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Drucken ohne dialog
+        ' Drucken ohne dialog. The printer's controller again: Mono's preview leaves its own on the
+        ' document.
+        PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
         PrintDocument1.Print()
     End Sub
 End Class

@@ -35,6 +35,18 @@ Module Programmstart
     End Sub
 
     ''' <summary>
+    ''' Hands a web address to the desktop's browser; where Process.Start cannot (Mono), through
+    ''' xdg-open.
+    ''' </summary>
+    Public Sub Adresse_öffnen(Adresse As String)
+        Try
+            Process.Start(Adresse)
+        Catch ex As ComponentModel.Win32Exception
+            Process.Start("xdg-open", Adresse)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The server counts as offline until Try_SQL_Startup or the Server form connects.
     ''' </summary>
     Public Sub Register_in_SQL()

@@ -228,10 +228,10 @@ Public Class SQLServer
     End Sub
 
     Private Sub LinkLabel1_LinkClicked_1(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        System.Diagnostics.Process.Start("https://www.freemysqlhosting.net/register/ ")
+        Adresse_öffnen("https://www.freemysqlhosting.net/register/ ")
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        System.Diagnostics.Process.Start("https://wiki.example/Wiki/KeyManager_Wiki.html")
+        Adresse_öffnen("https://wiki.example/Wiki/KeyManager_Wiki.html")
     End Sub
 End Class

@@ -199,6 +199,6 @@ Public Class Settings
 #End Region
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        Process.Start("https://wiki.example/Wiki/KeyManager_Wiki.html")
+        Adresse_öffnen("https://wiki.example/Wiki/KeyManager_Wiki.html")
     End Sub
 End Class

@@ -64,6 +64,39 @@ Public Class EintragTests
     End Sub
 
     <Test>
+    Public Sub J9_Klick_auf_das_dritte_Konto_und_Mausbewegung_über_der_Tabelle()
+        Konto_anlegen("bert", "b", "b")
+        Konto_anlegen("carl", "c", "c")
+        Haupt.AktPfad.Text = "/"
+        KeyManager.GUITabelle.akt_tabelle()
+        Dim Fehler As Exception = Nothing
+        Dim Fang As ThreadExceptionEventHandler = Sub(s, a) Fehler = a.Exception
+        AddHandler System.Windows.Forms.Application.ThreadException, Fang
+        Try
+            Dim Zeile As Drawing.Rectangle = Haupt.DB.Items(2).Bounds
+            Dim Konto As String = Haupt.DB.Items(2).Text
+            Maus(Haupt.DB.PointToScreen(New Drawing.Point(Zeile.X + 40, Zeile.Y + 5)), "click 1")
+            Assert.AreEqual("/" & Konto, Haupt.AktPfad.Text)
+            Maus(Haupt.DB.PointToScreen(New Drawing.Point(Zeile.X + 40, Haupt.DB.ClientSize.Height - 5)), "")
+        Finally
+            RemoveHandler System.Windows.Forms.Application.ThreadException, Fang
+        End Try
+        Assert.IsNull(Fehler)
+    End Sub
+
+    ''' <summary>
+    ''' Moves the real mouse pointer to Punkt with xdotool (and clicks when asked), then lets the
+    ''' program handle the events.
+    ''' </summary>
+    Private Sub Maus(Punkt As Drawing.Point, Klick As String)
+        Process.Start(New ProcessStartInfo("xdotool", "mousemove " & Punkt.X & " " & Punkt.Y & " " & Klick) With {.UseShellExecute = False}).WaitForExit()
+        For i = 1 To 20
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Next
+    End Sub
+
+    <Test>
     Public Sub J10_Anschauen_füllt_die_Felder_nach_dem_Login_und_nur_mit_Rechten()
         Eintrag_anlegen("Mail", "http://localhost:1/login", "Pässwort1")
         Haupt.AktPfad.Text = "/anna"

@@ -18,6 +18,8 @@ Public Class ProgrammTests
         MySettings.Default.Einführung = False
         Haupt.ToolStripMenuItem19.PerformClick()
         Dim Hilfe = Application.OpenForms.OfType(Of KeyManager.Starthilfe).Single
+        ' The text is measured in a font the system can draw (Mono: the installed Averia Sans).
+        Assert.Less(Hilfe.Textlbl.PreferredSize.Height, Hilfe.Height)
         Hilfe.Bild.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Hilfe.Bild, {EventArgs.Empty})
         Assert.AreSame(Hilfe.Bild.Image, Application.OpenForms.OfType(Of KeyManager.Bildwatcher).Single.Anzeige.Image)
         For Seite = 1 To 12
@@ -114,6 +116,27 @@ Public Class ProgrammTests
         Dim Info = MyProject.Forms.InfoBox
         Assert.AreEqual("KeyManager", Info.Titel.Text)
         Assert.AreEqual("Version " & MyProject.Application.Info.Version.ToString, Info.Version.Text)
+    End Sub
+
+    <Test>
+    Public Sub J25_Hilfe_gibt_die_Wiki_Adresse_an_den_Desktop()
+        Dim Bin As String = IO.Path.Combine(IO.Path.GetTempPath, "km_bin_" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(Bin)
+        Dim Aufruf As String = Bin & "/aufruf.txt"
+        IO.File.WriteAllText(Bin & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > '" & Aufruf & "'" & vbLf)
+        Process.Start("chmod", "+x " & Bin & "/xdg-open").WaitForExit()
+        Dim Pfad As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Bin & ":" & Pfad)
+        Try
+            Haupt.HilfeToolStripMenuItem.PerformClick()
+            Dim Ende As Date = Now.AddSeconds(5)
+            While Not IO.File.Exists(Aufruf) AndAlso Now < Ende
+                Thread.Sleep(50)
+            End While
+            Assert.AreEqual("https://wiki.vendor-site.example/Wiki/KeyManager_Wiki.html", IO.File.ReadAllText(Aufruf).Trim)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", Pfad)
+        End Try
     End Sub
 
     <Test>

@@ -115,7 +115,36 @@ Public Class RegelTests
     End Sub
 
     <Test>
-    Public Sub J13_Drucken_zeigt_die_Vorschau_der_gewählten_Einträge()
+    Public Sub J28_Zwei_Anhänge_werden_gelistet_und_mit_dem_Bericht_gesendet()
+        Dim Ordner As String = Neuer_Ordner()
+        Dim Bericht = MyProject.Forms.Handler_Of_App_errors
+        Bericht.showerror("Kaputt", "Modul", "Quelle", "Daten")
+        Bericht.Show()
+        For Each Name In {"log1.txt", "log2.txt"}
+            IO.File.WriteAllText(Ordner & "/" & Name, "Inhalt von " & Name)
+            Antworte(Datei_wählen(Ordner & "/" & Name))
+            Bericht.Button3.PerformClick()
+            Warten()
+        Next
+        CollectionAssert.AreEqual({Ordner & "/log1.txt", Ordner & "/log2.txt"}, Bericht.ListBox1.Items)
+        Dim Vorher As Integer = MySettings.Default.SMTPPort
+        Using Server As New Postserver
+            MySettings.Default.SMTPPort = Server.Port
+            Try
+                Antworte(OK)
+                Bericht.Button1.PerformClick()
+                Warten()
+                StringAssert.Contains("Fehlerbericht wurde versendet", Gesehen.Last)
+                StringAssert.Contains("log1.txt", Server.Post.Single)
+                StringAssert.Contains("log2.txt", Server.Post.Single)
+            Finally
+                MySettings.Default.SMTPPort = Vorher
+            End Try
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub J13_Drucken_gibt_die_gewählten_Einträge_an_den_Drucker()
         MyProject.Forms.HS.Show()
         Warten()
         Dim Bild As String = Konto_anlegen("anna", "Geheim1!", "blau")
@@ -128,14 +157,17 @@ Public Class RegelTests
         Warten()
         Dim Vorschau = MyProject.Forms.Print
         Assert.IsTrue(Vorschau.Visible)
-        ' No printer here: the page is drawn on a picture.
-        Dim Seite As New Drawing.Bitmap(850, 1100)
-        Using Zeichnung = Drawing.Graphics.FromImage(Seite)
-            Zeichnung.Clear(Drawing.Color.White)
-            Vorschau.GetType.GetMethod("PrintDocument1_PrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Vorschau, {Vorschau.PrintDocument1, New Drawing.Printing.PrintPageEventArgs(Zeichnung, New Drawing.Rectangle(0, 0, 850, 1100), New Drawing.Rectangle(0, 0, 850, 1100), Nothing)})
-        End Using
-        Warten()
-        Assert.IsTrue(Enumerable.Range(100, 200).Any(Function(x) Enumerable.Range(100, 30).Any(Function(y) Seite.GetPixel(x, y).ToArgb <> Drawing.Color.White.ToArgb)))
+        ' .ci/run makes a cups-pdf printer the default; its pages go to ~/PDF.
+        Dim Ablage As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF"
+        IO.Directory.CreateDirectory(Ablage)
+        Dim Vorher As Integer = IO.Directory.GetFiles(Ablage, "*.pdf").Length
+        Vorschau.Button1.PerformClick()
+        Dim Ende As Date = Now.AddSeconds(30)
+        While IO.Directory.GetFiles(Ablage, "*.pdf").Length = Vorher AndAlso Now < Ende
+            Application.DoEvents()
+            Thread.Sleep(100)
+        End While
+        Assert.AreEqual(Vorher + 1, IO.Directory.GetFiles(Ablage, "*.pdf").Length)
         Assert.IsFalse(Gesehen.Any(Function(t) t.Contains("konnten nicht geladen")))
     End Sub
 
