@@ -47,10 +47,11 @@ Module Programmstart
     End Sub
 
     ''' <summary>
-    ''' The server counts as offline until Try_SQL_Startup or the Server form connects.
+    ''' The server counts as offline until Try_SQL_Startup or the Server form connects. Shown on
+    ''' HS's own icon: building the Server form would set StartSQL through its check box.
     ''' </summary>
     Public Sub Register_in_SQL()
-        SQLServer.Set_Server_Offline()
+        HS.Servericon.Image = My.Resources.Delete_40px
     End Sub
 
     ''' <summary>

@@ -104,60 +104,45 @@ Namespace My
                 Me("Autostart") = value
             End Set
         End Property
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("localhost")>  _
-        Public Property SMTPServer() As String
+        Public ReadOnly Property SMTPServer() As String
             Get
                 Return CType(Me("SMTPServer"),String)
             End Get
-            Set
-                Me("SMTPServer") = value
-            End Set
         End Property
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("25")>  _
-        Public Property SMTPPort() As Integer
+        Public ReadOnly Property SMTPPort() As Integer
             Get
                 Return CType(Me("SMTPPort"),Integer)
             End Get
-            Set
-                Me("SMTPPort") = value
-            End Set
         End Property
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("keymanager@localhost")>  _
-        Public Property SMTPMail() As String
+        Public ReadOnly Property SMTPMail() As String
             Get
                 Return CType(Me("SMTPMail"),String)
             End Get
-            Set
-                Me("SMTPMail") = value
-            End Set
         End Property
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
-        Public Property SMTPPasswort() As String
+        Public ReadOnly Property SMTPPasswort() As String
             Get
                 Return CType(Me("SMTPPasswort"),String)
             End Get
-            Set
-                Me("SMTPPasswort") = value
-            End Set
         End Property
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://vendor-site.example/version.txt")>  _
-        Public Property UpdateURL() As String
+        Public ReadOnly Property UpdateURL() As String
             Get
                 Return CType(Me("UpdateURL"),String)
             End Get
-            Set
-                Me("UpdateURL") = value
-            End Set
         End Property
     End Class
 End Namespace

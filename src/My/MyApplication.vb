@@ -7,6 +7,18 @@ Namespace My
             MainForm = NewMainForm
         End Sub
 
+        ''' <summary>
+        ''' Runs before the settings are saved on exit. Mono writes a user setting that still holds
+        ''' its default as an empty value, so each one gets its own value again.
+        ''' </summary>
+        Private Sub MyApplication_Shutdown(sender As Object, e As EventArgs) Handles Me.Shutdown
+            For Each Einstellung As Configuration.SettingsProperty In My.Settings.Properties
+                If Einstellung.Attributes.ContainsKey(GetType(Configuration.UserScopedSettingAttribute)) Then
+                    My.Settings(Einstellung.Name) = My.Settings(Einstellung.Name)
+                End If
+            Next
+        End Sub
+
         Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
             Try
                 My.Forms.Handler_Of_App_errors.showerror(e.Exception.Message, e.Exception.TargetSite.ToString, e.Exception.Source, e.Exception.Data.ToString)

@@ -143,12 +143,12 @@ Public Class KontoTests
         ' Right answer: a new random password is set and mailed.
         Dim Vorher As Integer = MySettings.Default.SMTPPort
         Using Server As New Postserver
-            MySettings.Default.SMTPPort = Server.Port
+            MySettings.Default("SMTPPort") = Server.Port
             Try
                 Antworte(Eingabe("blau"), OK, OK)
                 Menüpunkt("Password_forget")
             Finally
-                MySettings.Default.SMTPPort = Vorher
+                MySettings.Default("SMTPPort") = Vorher
             End Try
             StringAssert.Contains("neue Passwort finden sie in ihrem Email-Postfach", Gesehen.Last)
             StringAssert.Contains("To: anna@localhost", Server.Post.Single)

@@ -33,6 +33,22 @@ Public Class ProgrammTests
     End Sub
 
     <Test>
+    Public Sub Beim_Beenden_werden_die_Einstellungen_mit_ihren_Werten_gespeichert()
+        Dim Beenden As Action = Sub() MyProject.Application.GetType.GetMethod("OnShutdown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(MyProject.Application, Nothing)
+        Beenden()
+        ' Mono keeps user.config under a folder of the test host; the newest one is this save.
+        Dim Datei As String = IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", IO.SearchOption.AllDirectories).OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last
+        ' A first start that only finishes the tutorial.
+        IO.File.Delete(Datei)
+        MySettings.Default.Reload()
+        MySettings.Default.Einführung = True
+        Beenden()
+        Dim Gespeichert As String = IO.File.ReadAllText(Datei)
+        IO.File.Delete(Datei)
+        StringAssert.Contains("<value>https://example.org</value>", Gespeichert)
+    End Sub
+
+    <Test>
     Public Sub J18_Einstellungen_nach_Login_gespeichert_je_Konto()
         Antworte(Anmelden("Geheim1!", Bild, "blau"), OK)
         Haupt.EinstellungenToolStripMenuItem.PerformClick()
@@ -156,14 +172,14 @@ Public Class ProgrammTests
                                  End Sub)
         Dienst.Start()
         Try
-            MySettings.Default.UpdateURL = "http://127.0.0.1:18233/version.txt"
+            MySettings.Default("UpdateURL") = "http://127.0.0.1:18233/version.txt"
             KeyManager.Programmstart.set_Update()
             Assert.AreEqual("99.0.0.0", Haupt.Update.Text)
             Antwort = "0.9"
             KeyManager.Programmstart.set_Update()
             Assert.AreEqual("Aktuell", Haupt.Update.Text)
         Finally
-            MySettings.Default.UpdateURL = Vorher
+            MySettings.Default("UpdateURL") = Vorher
             Server.Stop()
         End Try
     End Sub

@@ -63,7 +63,7 @@ Public Class RegelTests
     <Test>
     Public Sub J24_Support_meldet_einen_Fehler_beim_Senden()
         Dim Vorher As Integer = MySettings.Default.SMTPPort
-        MySettings.Default.SMTPPort = 1
+        MySettings.Default("SMTPPort") = 1
         Try
             MyProject.Forms.HS.ToolStripMenuItem14.PerformClick()
             Dim Form = MyProject.Forms.Support
@@ -79,7 +79,7 @@ Public Class RegelTests
             StringAssert.Contains("Bei der Datenweiterleitung trat der Fehler", Gesehen.Last)
             Assert.IsTrue(Form.Visible)
         Finally
-            MySettings.Default.SMTPPort = Vorher
+            MySettings.Default("SMTPPort") = Vorher
         End Try
     End Sub
 
@@ -87,7 +87,7 @@ Public Class RegelTests
     Public Sub J24_Support_sendet_die_Nachricht_an_den_Support()
         Dim Vorher As Integer = MySettings.Default.SMTPPort
         Using Server As New Postserver
-            MySettings.Default.SMTPPort = Server.Port
+            MySettings.Default("SMTPPort") = Server.Port
             Try
                 MyProject.Forms.HS.ToolStripMenuItem14.PerformClick()
                 Dim Form = MyProject.Forms.Support
@@ -100,7 +100,7 @@ Public Class RegelTests
                 StringAssert.Contains("To: support@reports.example", Server.Post.Single)
                 StringAssert.Contains("Wie drucke ich?", Server.Text)
             Finally
-                MySettings.Default.SMTPPort = Vorher
+                MySettings.Default("SMTPPort") = Vorher
             End Try
         End Using
     End Sub
@@ -129,7 +129,7 @@ Public Class RegelTests
         CollectionAssert.AreEqual({Ordner & "/log1.txt", Ordner & "/log2.txt"}, Bericht.ListBox1.Items)
         Dim Vorher As Integer = MySettings.Default.SMTPPort
         Using Server As New Postserver
-            MySettings.Default.SMTPPort = Server.Port
+            MySettings.Default("SMTPPort") = Server.Port
             Try
                 Antworte(OK)
                 Bericht.Button1.PerformClick()
@@ -138,7 +138,7 @@ Public Class RegelTests
                 StringAssert.Contains("log1.txt", Server.Post.Single)
                 StringAssert.Contains("log2.txt", Server.Post.Single)
             Finally
-                MySettings.Default.SMTPPort = Vorher
+                MySettings.Default("SMTPPort") = Vorher
             End Try
         End Using
     End Sub

@@ -69,6 +69,8 @@ Public Class ServerTests
         Finally
             KeyManager.SQLHandler.Deconnect()
             Warten()
+            ' No connection at all, as after a restart.
+            GetType(KeyManager.SQLHandler).GetField("Con", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
         End Try
     End Sub
 End Class
