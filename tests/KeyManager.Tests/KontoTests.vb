@@ -141,15 +141,9 @@ Public Class KontoTests
         StringAssert.Contains("Antwort stimmt nicht", Gesehen.Last)
         Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Geheim1!"), Lesen("Passwort", Ordner & "/Account/anna.INI"))
         ' Right answer: a new random password is set and mailed.
-        Dim Vorher As Integer = MySettings.Default.SMTPPort
         Using Server As New Postserver
-            MySettings.Default("SMTPPort") = Server.Port
-            Try
-                Antworte(Eingabe("blau"), OK, OK)
-                Menüpunkt("Password_forget")
-            Finally
-                MySettings.Default("SMTPPort") = Vorher
-            End Try
+            Antworte(Eingabe("blau"), OK, OK)
+            Menüpunkt("Password_forget")
             StringAssert.Contains("neue Passwort finden sie in ihrem Email-Postfach", Gesehen.Last)
             StringAssert.Contains("To: anna@localhost", Server.Post.Single)
             Dim Neu As String = Server.Text.Split({"lautet: "}, StringSplitOptions.None)(1).Split({vbCrLf}, StringSplitOptions.None)(0)

@@ -6,12 +6,14 @@ Imports System.Security.Cryptography.X509Certificates
 ''' <summary>
 ''' A small SMTP server of the tests' own on 127.0.0.1 with STARTTLS (the program sends with
 ''' EnableSsl). Its certificate is made with openssl for each run; the tests' process accepts it.
+''' While it runs, the program's SMTPPort points at it.
 ''' </summary>
 Friend Class Postserver
     Implements IDisposable
 
     Private ReadOnly Horcher As New TcpListener(IPAddress.Loopback, 0)
     Private ReadOnly Zertifikat As X509Certificate2
+    Private ReadOnly Voriger_Port As Integer = KeyManager.My.MySettings.Default.SMTPPort
     ''' <summary>
     ''' The DATA of each mail received.
     ''' </summary>
@@ -31,6 +33,7 @@ Friend Class Postserver
         Zertifikat = New X509Certificate2(Ordner & "/cert.pfx", "km")
         ServicePointManager.ServerCertificateValidationCallback = Function(s, c, k, f) True
         Horcher.Start()
+        KeyManager.My.MySettings.Default("SMTPPort") = Port
         Dim Dienst As New Threading.Thread(AddressOf Bedienen) With {.IsBackground = True}
         Dienst.Start()
     End Sub
@@ -100,5 +103,6 @@ Friend Class Postserver
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Horcher.Stop()
+        KeyManager.My.MySettings.Default("SMTPPort") = Voriger_Port
     End Sub
 End Class

@@ -85,23 +85,17 @@ Public Class RegelTests
 
     <Test>
     Public Sub J24_Support_sendet_die_Nachricht_an_den_Support()
-        Dim Vorher As Integer = MySettings.Default.SMTPPort
         Using Server As New Postserver
-            MySettings.Default("SMTPPort") = Server.Port
-            Try
-                MyProject.Forms.HS.ToolStripMenuItem14.PerformClick()
-                Dim Form = MyProject.Forms.Support
-                Form.Antwortadresse.Text = "anna@localhost"
-                Form.Nachrichtentext.Text = "Wie drucke ich?"
-                Antworte(OK)
-                Form.Senden.PerformClick()
-                Warten()
-                StringAssert.Contains("an den Support versendet", Gesehen.Last)
-                StringAssert.Contains("To: support@reports.example", Server.Post.Single)
-                StringAssert.Contains("Wie drucke ich?", Server.Text)
-            Finally
-                MySettings.Default("SMTPPort") = Vorher
-            End Try
+            MyProject.Forms.HS.ToolStripMenuItem14.PerformClick()
+            Dim Form = MyProject.Forms.Support
+            Form.Antwortadresse.Text = "anna@localhost"
+            Form.Nachrichtentext.Text = "Wie drucke ich?"
+            Antworte(OK)
+            Form.Senden.PerformClick()
+            Warten()
+            StringAssert.Contains("an den Support versendet", Gesehen.Last)
+            StringAssert.Contains("To: support@reports.example", Server.Post.Single)
+            StringAssert.Contains("Wie drucke ich?", Server.Text)
         End Using
     End Sub
 
@@ -127,19 +121,13 @@ Public Class RegelTests
             Warten()
         Next
         CollectionAssert.AreEqual({Ordner & "/log1.txt", Ordner & "/log2.txt"}, Bericht.ListBox1.Items)
-        Dim Vorher As Integer = MySettings.Default.SMTPPort
         Using Server As New Postserver
-            MySettings.Default("SMTPPort") = Server.Port
-            Try
-                Antworte(OK)
-                Bericht.Button1.PerformClick()
-                Warten()
-                StringAssert.Contains("Fehlerbericht wurde versendet", Gesehen.Last)
-                StringAssert.Contains("log1.txt", Server.Post.Single)
-                StringAssert.Contains("log2.txt", Server.Post.Single)
-            Finally
-                MySettings.Default("SMTPPort") = Vorher
-            End Try
+            Antworte(OK)
+            Bericht.Button1.PerformClick()
+            Warten()
+            StringAssert.Contains("Fehlerbericht wurde versendet", Gesehen.Last)
+            StringAssert.Contains("log1.txt", Server.Post.Single)
+            StringAssert.Contains("log2.txt", Server.Post.Single)
         End Using
     End Sub
 
