@@ -25,7 +25,8 @@ Public Class Handler_Of_App_errors
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' The form stays disabled while the synchronous send runs, so the report cannot go out
-        ' twice. Only a failure re-enables it; success closes the form.
+        ' twice. Senden enables it again: after a failure, and before it closes on success, as
+        ' Mono's Form ignores a close while it is disabled.
         Me.Enabled = False
         Senden()
     End Sub
@@ -51,6 +52,7 @@ Public Class Handler_Of_App_errors
             Smtpput.EnableSsl = True
             Smtpput.Send(Nachricht)
             MsgBox("Der Fehlerbericht wurde versendet! Wir danken ihnen dass sie uns dabei unterstützen das Programm weiter zu verbessern. Sollten die Probleme weiterhin bestehen kontaktieren sie bitte den Support ", 64 + 0, vbNullString)
+            Me.Enabled = True
             Me.Close()
         Catch ex As Exception
             MessageBox.Show("Bei der Datenweiterleitung trat der Fehler '" & ex.Message & "' auf! Bitte Probiere es später erneut", "Support anfordern", MessageBoxButtons.OK, MessageBoxIcon.Error)

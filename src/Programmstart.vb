@@ -47,11 +47,10 @@ Module Programmstart
     End Sub
 
     ''' <summary>
-    ''' The server counts as offline until Try_SQL_Startup or the Server form connects. Shown on
-    ''' HS's own icon: building the Server form would set StartSQL through its check box.
+    ''' The server counts as offline until Try_SQL_Startup or the Server form connects.
     ''' </summary>
     Public Sub Register_in_SQL()
-        HS.Servericon.Image = My.Resources.Delete_40px
+        SQLServer.Set_Server_Offline()
     End Sub
 
     ''' <summary>

@@ -200,8 +200,9 @@ Public Class SQLServer
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
-        ' This keeps StartSQL in step with the box, and Load reads it back.
-        My.Settings.StartSQL = CheckBox1.Checked
+        ' This keeps StartSQL in step with the box, and Load reads it back. The designer's tick
+        ' comes before the form has a handle and leaves StartSQL as saved.
+        If IsHandleCreated Then My.Settings.StartSQL = CheckBox1.Checked
 
     End Sub
 

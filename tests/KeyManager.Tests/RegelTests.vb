@@ -129,6 +129,7 @@ Public Class RegelTests
             StringAssert.Contains("log1.txt", Server.Post.Single)
             StringAssert.Contains("log2.txt", Server.Post.Single)
         End Using
+        Assert.IsFalse(Bericht.Visible)
     End Sub
 
     <Test>

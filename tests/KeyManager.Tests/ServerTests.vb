@@ -56,9 +56,17 @@ Public Class ServerTests
             Antworte(OK)
             Form.Button1.PerformClick()
             Warten()
+            ' Unticked in one session, the box stays so when the form is built in the next;
+            ' ticked again, the next start reconnects.
+            Form.CheckBox1.Checked = False
+            MyProject.Forms.SQLServer = Nothing
+            MyProject.Forms.SQLServer.Show()
+            Warten()
+            Assert.IsFalse(MyProject.Forms.SQLServer.CheckBox1.Checked Or MySettings.Default.StartSQL)
             Dim Zweiter As String = Neuer_Ordner()
             IO.File.Copy(Erster & "/Ressourcen/SQL.INI", Zweiter & "/Ressourcen/SQL.INI")
-            MySettings.Default.StartSQL = True
+            MyProject.Forms.SQLServer.Show()
+            MyProject.Forms.SQLServer.CheckBox1.Checked = True
             Antworte(OK)
             Haupt.Show()
             Warten()
