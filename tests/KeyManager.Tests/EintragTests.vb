@@ -3,15 +3,7 @@ Imports KeyManager.My
 
 <TestFixture, Apartment(ApartmentState.STA)>
 Public Class EintragTests
-    Private Ordner, Bild As String
-
-    <SetUp>
-    Public Sub Konto()
-        Ordner = Neuer_Ordner()
-        Haupt.Show()
-        Warten()
-        Bild = Konto_anlegen("anna", "Geheim1!", "blau")
-    End Sub
+    Inherits Mit_Konto
 
     <Test>
     Public Sub J8_Speichern_schreibt_den_Eintrag_verschlüsselt()

@@ -194,3 +194,18 @@ Friend Module Eintraghilfe
         Return Haupt.DB.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
     End Function
 End Module
+
+''' <summary>
+''' Fixtures whose tests begin with a new data folder, HS shown and the account anna.
+''' </summary>
+Public MustInherit Class Mit_Konto
+    Protected Ordner, Bild As String
+
+    <SetUp>
+    Public Sub Konto()
+        Ordner = Neuer_Ordner()
+        Haupt.Show()
+        Warten()
+        Bild = Konto_anlegen("anna", "Geheim1!", "blau")
+    End Sub
+End Class

@@ -3,14 +3,10 @@ Imports KeyManager.My
 
 <TestFixture, Apartment(ApartmentState.STA)>
 Public Class LoginseitenTests
-    Private Ordner, Bild As String
+    Inherits Mit_Konto
 
     <SetUp>
-    Public Sub Konto()
-        Ordner = Neuer_Ordner()
-        Haupt.Show()
-        Warten()
-        Bild = Konto_anlegen("anna", "Geheim1!", "blau")
+    Public Sub Eintrag()
         Eintrag_anlegen("Mail", "http://localhost:1/login", "Pässwort1")
         Haupt.AktPfad.Text = "/anna"
     End Sub

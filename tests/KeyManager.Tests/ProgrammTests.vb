@@ -3,15 +3,7 @@ Imports KeyManager.My
 
 <TestFixture, Apartment(ApartmentState.STA)>
 Public Class ProgrammTests
-    Private Ordner, Bild As String
-
-    <SetUp>
-    Public Sub Konto()
-        Ordner = Neuer_Ordner()
-        Haupt.Show()
-        Warten()
-        Bild = Konto_anlegen("anna", "Geheim1!", "blau")
-    End Sub
+    Inherits Mit_Konto
 
     <Test>
     Public Sub J3_Tutorial_hat_13_Seiten_und_markiert_die_Einführung()
