@@ -8,12 +8,14 @@ Public Class AddAccount
     Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
         ' Element 0 is the image path; element 1 is kept in the hidden Zahl label.
         Dim Bilderdatei As String() = Global.KeyManager.SBild.Get_Random_Pic()
+        SBild.Image?.Dispose()
         SBild.Image = Image.FromFile(Bilderdatei(0))
         Zahl.Text = Bilderdatei(1)
     End Sub
 
     Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         Dim Bilderdatei As String() = Global.KeyManager.SBild.Get_Random_Pic()
+        SBild.Image?.Dispose()
         SBild.Image = Image.FromFile(Bilderdatei(0))
         Zahl.Text = Bilderdatei(1)
     End Sub

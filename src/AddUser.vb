@@ -100,7 +100,7 @@ Module AddUser
                     End If
                     HS.HS_Akt()
                 Catch ex As Exception
-                    MsgBox("Fehler beim löschen! Fehler: " & MsgBoxStyle.Critical)
+                    MsgBox("Fehler beim löschen! Fehler: " & ex.Message, MsgBoxStyle.Critical)
                 End Try
             End If
         End If
@@ -115,7 +115,7 @@ Module AddUser
                     If set_Banned(Benutzer) = True Then MsgBox("Server wurde Aktualisiert!", MsgBoxStyle.Information)
                     HS.HS_Akt()
                 Catch ex As Exception
-                    MsgBox("Fehler beim Sperren! Fehler: " & MsgBoxStyle.Critical)
+                    MsgBox("Fehler beim Sperren! Fehler: " & ex.Message, MsgBoxStyle.Critical)
 
                 End Try
             End If

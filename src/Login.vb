@@ -9,6 +9,7 @@ Partial Public Class Login
             Set_Daten(AktBenutzer)
         Else
             Me.Close()
+            Exit Sub
         End If
         If Settings.Read_Setting(1, HS.AktUser.Text) = True Then
             Check_Auto_Login(AktBenutzer)

@@ -50,18 +50,20 @@ Module resetsperre
                 Exit Sub
             End If
             Dim r As String = RandomString(12)
+            Using MI As New MailMessage
+                MI.From = New MailAddress(SMTPMail) 'Absender
+                MI.To.Add(Get_Email(benutzer)) 'Empfänger
+                MI.Subject = "Passwort Zurücksetzen -KeyManager"
+                MI.Body = "Ihr Passwort für den Benutzer: " & benutzer & " wurde am " & Now.ToShortDateString & " um " & Now.ToShortTimeString & " zurückgesetzt! Ihr neues Passwort lautet: " & r & vbNewLine & "Diese Email wurde automatisch versendet! Bitte antworten sie nicht auf diese Email"
+                Threading.Thread.Sleep(200)
+                Using SMTP As New SmtpClient(SMTPServer)
+                    SMTP.Port = SMTPPort
+                    SMTP.Credentials = New System.Net.NetworkCredential(SMTPMail, E)
+                    SMTP.EnableSsl = True
+                    SMTP.Send(MI)
+                End Using
+            End Using
             Set_Passwort(benutzer, r)
-            Dim MI As New MailMessage
-            MI.From = New MailAddress(SMTPMail) 'Absender
-            MI.To.Add(Get_Email(benutzer)) 'Empfänger
-            MI.Subject = "Passwort Zurücksetzen -KeyManager"
-            MI.Body = "Ihr Passwort für den Benutzer: " & benutzer & " wurde am " & Now.ToShortDateString & " um " & Now.ToShortTimeString & " zurückgesetzt! Ihr neues Passwort lautet: " & r & vbNewLine & "Diese Email wurde automatisch versendet! Bitte antworten sie nicht auf diese Email"
-            Threading.Thread.Sleep(200)
-            Dim SMTP As New SmtpClient(SMTPServer)
-            SMTP.Port = SMTPPort
-            SMTP.Credentials = New System.Net.NetworkCredential(SMTPMail, E)
-            SMTP.EnableSsl = True
-            SMTP.Send(MI)
             If Settings.Read_Setting(3, benutzer) = True Then
                 If Login.IS_Possible_to_open(benutzer) = False Then
                     Runfile(Get_Save_Path(benutzer) & ".RUN")
@@ -80,17 +82,19 @@ Module resetsperre
             Dim Passwort As String = InputBox("Wie lautet ihr neues Passwort?", "Update Passwort")
             If Passwort = Nothing Then Exit Sub
             Set_Passwort(benutzer, Passwort)
-            Dim MI As New MailMessage
-            MI.From = New MailAddress(SMTPMail) 'Absender
-            MI.To.Add(Get_Email(benutzer)) 'Empfänger
-            MI.Subject = "Passwort Aktualisiert -KeyManager"
-            MI.Body = "Ihr Passwort für den Benutzer: " & benutzer & " wurde am " & Now.ToShortDateString & " um " & Now.ToShortTimeString & " geändert! Ihr neues Passwort lautet: " & Passwort & vbNewLine & "Diese Email wurde automatisch versendet! Bitte antworten sie nicht auf diese Email"
-            Threading.Thread.Sleep(200)
-            Dim SMTP As New SmtpClient(SMTPServer)
-            SMTP.Port = SMTPPort
-            SMTP.Credentials = New System.Net.NetworkCredential(SMTPMail, E)
-            SMTP.EnableSsl = True
-            SMTP.Send(MI)
+            Using MI As New MailMessage
+                MI.From = New MailAddress(SMTPMail) 'Absender
+                MI.To.Add(Get_Email(benutzer)) 'Empfänger
+                MI.Subject = "Passwort Aktualisiert -KeyManager"
+                MI.Body = "Ihr Passwort für den Benutzer: " & benutzer & " wurde am " & Now.ToShortDateString & " um " & Now.ToShortTimeString & " geändert!" & vbNewLine & "Diese Email wurde automatisch versendet! Bitte antworten sie nicht auf diese Email"
+                Threading.Thread.Sleep(200)
+                Using SMTP As New SmtpClient(SMTPServer)
+                    SMTP.Port = SMTPPort
+                    SMTP.Credentials = New System.Net.NetworkCredential(SMTPMail, E)
+                    SMTP.EnableSsl = True
+                    SMTP.Send(MI)
+                End Using
+            End Using
             MsgBox("Passwort wurde geändert!", vbInformation)
         Catch ex As Exception
             MsgBox("Bei der Datenweiterleitung per Email trat der Fehler '" & ex.Message & "' auf! Bitte Probiere es später erneut", vbCritical)

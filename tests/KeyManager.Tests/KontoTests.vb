@@ -96,6 +96,12 @@ Public Class KontoTests
         Dim Vorher As Integer = Gesehen.Count
         Assert.IsTrue(Haupt.Try_Login())
         Assert.AreEqual(Vorher, Gesehen.Count)
+        ' Once locked, the account is refused even with the saved login.
+        Antworte(Ja, OK)
+        Menüpunkt("Lock_user")
+        Antworte(OK)
+        Assert.IsFalse(Haupt.Try_Login())
+        StringAssert.Contains("gesperrt", Gesehen.Last)
     End Sub
 
     <Test>
@@ -120,8 +126,13 @@ Public Class KontoTests
     Public Sub J7_Kontomenü_Passwort_ändern_bearbeiten_und_löschen()
         Dim Ordner As String = Neuer_Ordner()
         Dim Bild As String = Konto_anlegen("anna", "Geheim1!", "blau")
-        Antworte(Anmelden("Geheim1!", Bild, "blau"), Eingabe("Neu2?"), OK, OK)
-        Menüpunkt("Password_change")
+        Using Server As New Postserver
+            Antworte(Anmelden("Geheim1!", Bild, "blau"), Eingabe("Neu2?"), OK, OK)
+            Menüpunkt("Password_change")
+            StringAssert.Contains("Passwort wurde geändert", Gesehen.Last)
+            ' The mail tells of the change without the password the user chose.
+            StringAssert.DoesNotContain("Neu2?", Server.Text)
+        End Using
         Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Neu2?"), Lesen("Passwort", Ordner & "/Account/anna.INI"))
         Antworte(Anmelden("Neu2?", Bild, "blau"))
         Menüpunkt("Edit_user")
@@ -139,6 +150,11 @@ Public Class KontoTests
         Antworte(Eingabe("rot"), OK)
         Menüpunkt("Password_forget")
         StringAssert.Contains("Antwort stimmt nicht", Gesehen.Last)
+        Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Geheim1!"), Lesen("Passwort", Ordner & "/Account/anna.INI"))
+        ' Right answer, but the mail cannot go out: the old password stays.
+        Antworte(Eingabe("blau"), OK)
+        Menüpunkt("Password_forget")
+        StringAssert.Contains("Datenweiterleitung", Gesehen.Last)
         Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Geheim1!"), Lesen("Passwort", Ordner & "/Account/anna.INI"))
         ' Right answer: a new random password is set and mailed.
         Using Server As New Postserver
