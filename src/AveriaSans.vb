@@ -25,8 +25,8 @@ Module AveriaSans
             _SF = New PrivateFontCollection
             Dim fontMemPointer As IntPtr = Marshal.AllocCoTaskMem(My.Resources.AveriaSans_Regular.Length)
             Marshal.Copy(My.Resources.AveriaSans_Regular, 0, fontMemPointer, My.Resources.AveriaSans_Regular.Length)
+            ' The collection reads the font from this memory as long as it lives, so it is not freed.
             _SF.AddMemoryFont(fontMemPointer, My.Resources.AveriaSans_Regular.Length)
-            Marshal.FreeCoTaskMem(fontMemPointer)
         Catch ex As Exception
 
         End Try

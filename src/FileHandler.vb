@@ -90,6 +90,7 @@ Module FileHandler
         'Angezeigte Daten
         If My.Computer.Clipboard.GetText() = Nothing Then
             MsgBox("Bitte Kopiere erst einen Inhalt in deine Zwischenablage! ", vbExclamation)
+            HS.WindowState = LastState
             Exit Sub
         End If
         ' Load_Ersteller clears every field, so pasting happens after it. A paste into Ort always
@@ -239,7 +240,7 @@ Module FileHandler
             HS.Bild.Text = Load_Pic(Name, Benutzer)
 
             If HS.Bild.Text <> Nothing Then
-                HS.iconp.Image = Image.FromFile(Load_Pic(Name, Benutzer))
+                HS.iconp.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Load_Pic(Name, Benutzer))))
             Else
                 HS.iconp.Image = My.Resources.icons8_Key_64px
             End If
@@ -279,7 +280,7 @@ Module FileHandler
         Try
             'png sicherer!
             Dim DestPfad As String = Infos.Path & "/" & Get_User(Benutzer) & "/DB/" & name & ".png"
-            My.Computer.FileSystem.CopyFile(HS.Bild.Text, DestPfad, True)
+            If HS.Bild.Text <> DestPfad Then My.Computer.FileSystem.CopyFile(HS.Bild.Text, DestPfad, True)
         Catch ex As Exception
             MsgBox("Fehler beim Speichern des Icons! Fehler: " & ex.Message, MsgBoxStyle.Information)
         End Try

@@ -436,12 +436,15 @@ Module GUITabelle
             Dim file_pfad As String = Infos.Path & "/" & Get_User(benutzer) & "/DB/" & item & ".png"
 
             If My.Computer.FileSystem.FileExists(file_pfad) Then
-                map.Images.Add("image", Image.FromFile(file_pfad)) 'Normaler Key/Passwort Eintrag!
+                map.Images.Add("image", Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(file_pfad)))) 'Normaler Key/Passwort Eintrag!
             Else
                 map.Images.Add("image", My.Resources.icons8_Key_64px)
             End If
         Next
 
+        ' The list it replaces is released; the pictures are read into memory, so no file stays open.
+        Dim Alt As ImageList = target.SmallImageList
         target.SmallImageList = map
+        Alt?.Dispose()
     End Function
 End Module

@@ -204,9 +204,9 @@ Partial Public Class HS
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Dim laenge As String = InputBox("Passwortlänge: ", "")
 
-        ' InputBox returns "" on Cancel or empty input, and then no password is generated. The
-        ' sound plays either way.
-        If laenge <> "" Then
+        ' InputBox returns "" on Cancel or empty input, and then, as for any input that is no
+        ' number, no password is generated. The sound plays either way.
+        If IsNumeric(laenge) Then
             Passwort.Text = RandomString(laenge)
         End If
         System.Media.SystemSounds.Asterisk.Play()
@@ -489,6 +489,7 @@ Partial Public Class HS
 
         e.Graphics.DrawString("test", textFont1, Brushes.Chocolate, 100, 100)
         e.Graphics.DrawString("body", textFont2, Brushes.CornflowerBlue, 100, 125)
+        textFont1.Dispose() : textFont2.Dispose()
     End Sub
 
     Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem8.Click
@@ -648,6 +649,7 @@ Partial Public Class HS
         If Not iconp = Nothing Then
 
             Bild.Text = iconp
+            Me.iconp.Image?.Dispose()
             Me.iconp.Image = Image.FromFile(iconp)
         End If
 
@@ -670,14 +672,14 @@ Partial Public Class HS
 
 
     Private Sub AutostartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AutostartToolStripMenuItem.Click
-        ' Only the No answer removes the startup shortcut. If that deletion fails, Autostart keeps
-        ' its old value because the assignment comes after DeleteFile. A Yes answer only sets the
-        ' setting and writes no shortcut here.
+        ' Only the No answer removes the startup shortcut. Autostart is set off first, so it is off
+        ' even when there is no shortcut to delete. A Yes answer only sets the setting and writes
+        ' no shortcut here.
         If MsgBox("Willst du dass sich KeyManager automatisch beim Computerstart startet?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
 
             Try
-                My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "/KeyManager.lnk")
                 My.Settings.Autostart = False
+                My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "/KeyManager.lnk")
             Catch ex As Exception
             End Try
 

@@ -75,13 +75,12 @@ Partial Public Class HS
 
             For i = 1 To Count
 
-                ' Options are compared against index 1, the first one after the program path, and
-                ' the match is exact and case-sensitive.
-                If args(1) = "-StartMinimized" Then
+                ' Each option is compared in turn, and the match is exact and case-sensitive.
+                If args(i) = "-StartMinimized" Then
                     Me.WindowState = FormWindowState.Minimized
                 End If
 
-                If args(1) = "-INIBrowser" Then
+                If args(i) = "-INIBrowser" Then
                     ' This window is minimized before the browser takes over so it stays out of
                     ' the way while the browser is shown.
                     Me.WindowState = FormWindowState.Minimized

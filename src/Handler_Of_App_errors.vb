@@ -32,25 +32,27 @@ Public Class Handler_Of_App_errors
     End Sub
     Public Sub Senden()
         Try
-            Dim Nachricht = New MailMessage()
-            Nachricht.From = New MailAddress(Infos.SMTPMail)
-            Nachricht.To.Add("support@reports.example")
+            Using Nachricht = New MailMessage()
+                Nachricht.From = New MailAddress(Infos.SMTPMail)
+                Nachricht.To.Add("support@reports.example")
 
-            Nachricht.Subject = "Fehlerbericht-KeyManager"
+                Nachricht.Subject = "Fehlerbericht-KeyManager"
 
 
-            Nachricht.Body = Date.Today & " Ein neuer Fehlerbericht wurde erstellt: " & Fehlerb
-            For Each anhang In anhänge
-                ' A missing or locked file throws here and goes to the Catch, so nothing is sent.
-                Nachricht.Attachments.Add(New Attachment(anhang))
-            Next
+                Nachricht.Body = Date.Today & " Ein neuer Fehlerbericht wurde erstellt: " & Fehlerb
+                For Each anhang In anhänge
+                    ' A missing or locked file throws here and goes to the Catch, so nothing is sent.
+                    Nachricht.Attachments.Add(New Attachment(anhang))
+                Next
 
-            Thread.Sleep(200)
-            Dim Smtpput = New SmtpClient(Infos.SMTPServer)
-            Smtpput.Port = Infos.SMTPPort
-            Smtpput.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.E)
-            Smtpput.EnableSsl = True
-            Smtpput.Send(Nachricht)
+                Thread.Sleep(200)
+                Using Smtpput = New SmtpClient(Infos.SMTPServer)
+                    Smtpput.Port = Infos.SMTPPort
+                    Smtpput.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.E)
+                    Smtpput.EnableSsl = True
+                    Smtpput.Send(Nachricht)
+                End Using
+            End Using
             MsgBox("Der Fehlerbericht wurde versendet! Wir danken ihnen dass sie uns dabei unterstützen das Programm weiter zu verbessern. Sollten die Probleme weiterhin bestehen kontaktieren sie bitte den Support ", 64 + 0, vbNullString)
             Me.Enabled = True
             Me.Close()

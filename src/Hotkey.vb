@@ -29,23 +29,24 @@ Public NotInheritable Class Hotkey
             If _Value <> 0 Then
                 Dim Modifiers As Integer = 0
                 If (Keys.Alt = (CInt(value) And Keys.Alt)) Then
-                    Modifiers = (Modifiers Or 4)
+                    Modifiers = (Modifiers Or 1)
                 End If
 
                 If (Keys.Control = (CInt(value) And Keys.Control)) Then
                     Modifiers = (Modifiers Or 2)
                 End If
                 If (Keys.Shift = (CInt(value) And Keys.Shift)) Then
-                    Modifiers = (Modifiers Or 1)
+                    Modifiers = (Modifiers Or 4)
                 End If
                 If (_WinKey = (_Value And _WinKey)) Then
                     Modifiers = (Modifiers Or 8)
                 End If
                 ' The whole key value is the hotkey ID, and its low 16 bits are the key code.
                 ' Ctrl+F5 is &H20074, giving ID &H20074, key &H74 and modifiers 2. A failed
-                ' registration only shows a message.
+                ' registration shows a message and leaves no ID to release.
                 If (RegisterHotKey(Handle, _Value, Modifiers, (_Value And 65535)) = 0) Then
                     MsgBox("Hotkeys können nicht verwendet werden! Globale Hotkeys sind schon regestriert durch eine andere app", MsgBoxStyle.Exclamation)
+                    _Value = 0
                 End If
             End If
         End Set

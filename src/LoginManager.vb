@@ -371,8 +371,9 @@ Public Class LoginManager
 
     Private Sub Button1_Click_2(sender As Object, e As EventArgs) Handles Button1.Click
         Dim length As String = InputBox("Passwortlänge: ")
-        ' An empty input, which includes Cancel, leaves the clipboard unchanged.
-        If length = vbNullString Then Exit Sub
+        ' An empty input, which includes Cancel, or one that is no number leaves the clipboard
+        ' unchanged.
+        If Not IsNumeric(length) Then Exit Sub
         My.Computer.Clipboard.SetText(Verschlüsseln.RandomString(CLng(length)))
         MsgBox("Passwort wurde in die Zwischenablage geschreiben! ", MsgBoxStyle.Information)
     End Sub

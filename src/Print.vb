@@ -35,7 +35,7 @@ Public Class Print
             Dim Date2 As String = CStr(DateiInfo.LastWriteTime)
             Return {Zugriff_Out, Benutzername, Passwort, Email, Ort, Info, Date1, Date2}
         Catch ex As Exception
-
+            Throw
         End Try
         Return Nothing
     End Function
@@ -80,6 +80,7 @@ Public Class Print
                 e.Graphics.DrawString("Zuletzt geändert: " & RET(7), Font3, Brushes.Black, 100, Startpy + 25)
                 Startpy += 25
                 e.Graphics.DrawString("Gedruckt mit KeyManager: " & Now.ToShortDateString & " " & Now.ToShortTimeString, Font3, Brushes.Black, 100, Startpy + 25)
+                Font1.Dispose() : Font2.Dispose() : Font3.Dispose()
             Next
         Catch ex As Exception
             MsgBox("Daten konnten nicht geladen werden! Fehler: " & ex.Message, vbCritical)

@@ -15,7 +15,7 @@ Module SQLHandler
         Try
             SQLServer.Log.Text += vbNewLine + "Verbinde zu Server"
             Con = New MySqlConnection
-            Con.ConnectionString = "Server = " & IP & "; Database = " & Datenbank & "; Uid = " & uid & "; Pwd = " & pwd & "; Connect Timeout = 30; Port = " & port & ""
+            Con.ConnectionString = New MySqlConnectionStringBuilder With {.Server = IP, .Database = Datenbank, .UserID = uid, .Password = pwd, .ConnectionTimeout = 30, .Port = CUInt(port)}.ConnectionString
             Con.Open()
             If Ping() Then
                 MsgBox("Server Verbindung hergestellt!", MsgBoxStyle.Information)

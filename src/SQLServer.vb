@@ -65,15 +65,15 @@ Public Class SQLServer
     ''' comparison text. Only when all five pass is True returned.
     ''' </summary>
     Public Function Is_possible() As Boolean
-        If LoginName.Text = Nothing Or Loginpasswort.Text = "UserID:" Then
+        If LoginName.Text = Nothing Or LoginName.Text = "UserID" Then
             Return False
         ElseIf Loginpasswort.Text = Nothing Or Loginpasswort.Text = "Passwort" Then
             Return False
-        ElseIf Loginadresse.Text = Nothing Or Loginadresse.Text = "ServerAdresse:" Then
+        ElseIf Loginadresse.Text = Nothing Or Loginadresse.Text = "ServerAdresse" Then
             Return False
-        ElseIf ServerPort.Text = Nothing Or ServerPort.Text = "ServerPort:" Then
+        ElseIf ServerPort.Text = Nothing Or ServerPort.Text = "ServerPort" Then
             Return False
-        ElseIf Datenbank.Text = Nothing Or Datenbank.Text = "Datenbank:" Then
+        ElseIf Datenbank.Text = Nothing Or Datenbank.Text = "Datenbank" Then
             Return False
         End If
         Return True

@@ -20,6 +20,7 @@ Public Class Settings
         If My.Computer.FileSystem.FileExists(Infos.Path & "/Settings/" & Benutzer & "_Settings.INI") = False Then
             MsgBox("Einstellungsdatei wurde nicht gefunden! ", MsgBoxStyle.Critical)
             Close()
+            Exit Sub
         End If
 
         Try

@@ -119,6 +119,11 @@ Public Class EintragTests
             Warten()
             StringAssert.IsMatch("^[xyz]{16}$", Haupt.Passwort.Text)
             Assert.AreEqual("Mittel", Haupt.Safety.Text)
+            ' A length that is no number leaves the password as it is.
+            Antworte(Eingabe("zwölf"))
+            Haupt.Button5.PerformClick()
+            Warten()
+            StringAssert.IsMatch("^[xyz]{16}$", Haupt.Passwort.Text)
         Finally
             MySettings.Default.PasswortString = Vorher
         End Try

@@ -55,6 +55,11 @@ Public Class LoginseitenTests
         Seite.Button6.PerformClick()
         Warten()
         StringAssert.Contains("verurasacht Fehler", Gesehen.Last)
+        ' A password length that is no number is not taken.
+        Antworte(Eingabe("zwölf"))
+        Seite.Button1.PerformClick()
+        Warten()
+        CollectionAssert.DoesNotContain(Gesehen, "UNERWARTET")
     End Sub
 
     <Test>

@@ -34,8 +34,13 @@ Public Class ServerTests
             Form.Loginadresse.Text = "127.0.0.1"
             Form.ServerPort.Text = "3306"
             Form.Datenbank.Text = "keymanager_test"
-            Form.LoginName.Text = "km"
             Form.Loginpasswort.Text = "km-pass"
+            ' The user name still holds its placeholder.
+            Antworte(OK)
+            Form.Login_Login.PerformClick()
+            Warten()
+            StringAssert.Contains("Bitte fülle alle Felder aus", Gesehen.Last)
+            Form.LoginName.Text = "km"
             Antworte(OK, Ja)
             Form.Login_Login.PerformClick()
             Warten()
