@@ -62,7 +62,7 @@ Module AddUser
         WritePrivateProfileString("Passwort", "Wert", Verschlüsseln.GetMD5FromString(newpasswort), Get_Save_Path(Benutzer))
         MsgBox("Passwort wurde Aktualisiert!", MsgBoxStyle.Information)
 
-        If Update_Passwort(Benutzer, newpasswort) = True Then
+        If Update_Passwort(Benutzer, Verschlüsseln.GetMD5FromString(newpasswort)) = True Then
             MsgBox("Server wurde Aktualisiert!", MsgBoxStyle.Information)
         End If
     End Sub

@@ -56,6 +56,11 @@ Public Class ServerTests
             Haupt.Button6.PerformClick()
             Warten()
             Assert.AreEqual(KeyManager.Verschlüsseln.Encrypt("Neu!"), Abfrage("SELECT Passwort FROM Einträge WHERE Name = @p0", "Mail"))
+            ' A new account password reaches the server as the hash that the login checks.
+            Antworte(OK, OK)
+            KeyManager.AddUser.Set_Passwort("anna", "Neu2?")
+            Warten()
+            Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Neu2?"), Abfrage("SELECT Passwort FROM nutzer WHERE Username = @p0", "anna"))
 
             ' A second computer with the stored connection and StartSQL on fetches both at start.
             Antworte(OK)
@@ -76,7 +81,7 @@ Public Class ServerTests
             Haupt.Show()
             Warten()
             CollectionAssert.AreEqual({"anna"}, Tabelle)
-            Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Geheim1!"), Lesen("Passwort", Zweiter & "/Account/anna.INI"))
+            Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Neu2?"), Lesen("Passwort", Zweiter & "/Account/anna.INI"))
             Assert.AreEqual(KeyManager.Verschlüsseln.Encrypt("anna@localhost"), Lesen("Email", Zweiter & "/Account/anna.INI"))
             Assert.AreEqual(KeyManager.Verschlüsseln.Encrypt("Neu!"), Lesen("Passwort", Zweiter & "/Einträge/anna/DB/Mail.INI"))
         Finally
