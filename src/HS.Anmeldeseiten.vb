@@ -3,8 +3,6 @@ Imports System.Text
 Partial Public Class HS
     Inherits System.Windows.Forms.Form
 
-    'Wird vom Windows Form-Designer benötigt.
-
 #Region "Fenster Funktionen"
     Private Sub Benutzername_KeyDown(sender As Object, e As KeyEventArgs) Handles Benutzername.KeyDown
         If e.KeyCode = Keys.Enter Then

@@ -1,6 +1,54 @@
 Partial Class HS
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents Akt As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ServerErstellenbtn As ToolStripMenuItem
+    Friend WithEvents ServerStartenbtn As ToolStripMenuItem
+    Friend WithEvents Server As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Label1 As Label
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents DB As ListView
+    Friend WithEvents ColumnHeader2 As ColumnHeader
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents Bezeichnung As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents PictureBox9 As PictureBox
+    Friend WithEvents InfoTip As ToolTip
+    Friend WithEvents PictureBox7 As PictureBox
+    Friend WithEvents PictureBox8 As PictureBox
+    Friend WithEvents Email As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents PictureBox6 As PictureBox
+    Friend WithEvents PictureBox5 As PictureBox
+    Friend WithEvents PictureBox4 As PictureBox
+    Friend WithEvents Benutzername As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents PictureBox19 As PictureBox
+    Friend WithEvents Button6 As Button
+    Friend WithEvents PictureBox18 As PictureBox
+    Friend WithEvents iconp As PictureBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Zugriff As CheckedListBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents PictureBox15 As PictureBox
+    Friend WithEvents PictureBox16 As PictureBox
+    Friend WithEvents Infostxb As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents PictureBox14 As PictureBox
+    Friend WithEvents Button5 As Button
+    Friend WithEvents PictureBox10 As PictureBox
+    Friend WithEvents PictureBox13 As PictureBox
+    Friend WithEvents Passwort As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Button4 As Button
+    Friend WithEvents Button3 As Button
     Friend WithEvents PictureBox11 As Windows.Forms.PictureBox
     Friend WithEvents PictureBox12 As Windows.Forms.PictureBox
     Friend WithEvents Ort As Windows.Forms.TextBox
