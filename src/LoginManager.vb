@@ -3,7 +3,7 @@
 ''' so calling two of them on one instance makes save run both.
 ''' </summary>
 Public Class LoginManager
-    Dim Passworti As String
+    Dim Passwort As String
     Dim Email As String
     Dim Benutzername As String
     Dim ZInfos As String
@@ -11,7 +11,7 @@ Public Class LoginManager
     ''' Opens without navigating; the user enters the link and name through Panel2 and Panel3.
     ''' </summary>
     Sub New_Eintrag_with_erstellen()
-        AddHandler save.Click, AddressOf load2
+        AddHandler save.Click, AddressOf Save_New_Eintrag
         Me.Show()
     End Sub
     ''' <summary>
@@ -44,7 +44,7 @@ Public Class LoginManager
         Catch ex As Exception
             MsgBox("Fehler beim Verbinden zum Link! Fehler: " & ex.Message)
         End Try
-        AddHandler save.Click, AddressOf load1
+        AddHandler save.Click, AddressOf Save_Create_anmeldedata
         Me.Show()
     End Sub
     ''' <summary>
@@ -56,9 +56,8 @@ Public Class LoginManager
         HS.Bezeichnung.Text = Name
         Dim pfad As String = Infos.Path + "/" + FileHandler.Get_User(benutzer) + "/DB/" + Name + ".INI"
         INIRead.Lesen("Ort", "Wert", "", sb, sb.Capacity, pfad)
-        Dim lang As String = sb.ToString
+        Link.Text = sb.ToString
         sb.Clear()
-        Link.Text = lang
         EName.Text = Name
         Panel2.Visible = True
         Panel3.Visible = True
@@ -83,7 +82,7 @@ Public Class LoginManager
         Catch ex As Exception
             MsgBox("Fehler beim Verbinden zum Link! Fehler: " & ex.Message)
         End Try
-        AddHandler save.Click, AddressOf load3
+        AddHandler save.Click, AddressOf Save_Load_eintrag
         Me.Show()
     End Sub
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
@@ -100,22 +99,14 @@ Public Class LoginManager
     Private Function get_text(Art As String) As String
         Try
             If WebBrowser1.Document IsNot Nothing Then
-                Dim ahtmlinputelement As HtmlElement = WebBrowser1.Document.ActiveElement
-                Dim children As HtmlElement = WebBrowser1.Document.GetElementById(ahtmlinputelement.Id)
-                Dim array20(6) As String
-                array20(0) = Art
-                array20(1) = Me.EName.Text
-                array20(2) = ahtmlinputelement.Id.ToString
-                array20(3) = ahtmlinputelement.Name.ToString
-                array20(4) = ahtmlinputelement.TabIndex.ToString
-                array20(5) = Me.Link.Text
-                array20(6) = ahtmlinputelement.OuterHtml.ToString
-                Dim aantwort As New Create_Anmeldedata
-                Call aantwort.Show_New_Entry(array20(0), array20(1), array20(2), array20(3), array20(4), array20(5), array20(6), children.GetAttribute("value"))
+                Dim Element As HtmlElement = WebBrowser1.Document.ActiveElement
+                Dim Feld As HtmlElement = WebBrowser1.Document.GetElementById(Element.Id)
+                Dim Dialog As New Create_Anmeldedata
+                Call Dialog.Show_New_Entry(Art, Me.EName.Text, Element.Id.ToString, Element.Name.ToString, Element.TabIndex.ToString, Me.Link.Text, Element.OuterHtml.ToString, Feld.GetAttribute("value"))
                 ' Akt_Labels is hooked to the dialog closing, so the ID labels refresh with what
                 ' the dialog stored.
-                AddHandler aantwort.FormClosing, AddressOf Akt_Labels
-                Return (children.GetAttribute("value"))
+                AddHandler Dialog.FormClosing, AddressOf Akt_Labels
+                Return (Feld.GetAttribute("value"))
             End If
         Catch ex As Exception
             MsgBox("Fehler beim Anfordern wichtiger Informationen des elementes! Gehen sie sicher dess sie eine Textbox im Focus gesetzt habe und dass das element über eine ID verfügt! genauer Fehler: " & ex.Message, MsgBoxStyle.Exclamation)
@@ -178,7 +169,7 @@ Public Class LoginManager
             Exit Sub
         Else
         End If
-        Passworti = get_text("Passwort")
+        Passwort = get_text("Passwort")
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
@@ -214,9 +205,8 @@ Public Class LoginManager
     ''' </summary>
     Function Delete_Entry(Art As String, name As String) As String
         Try
-            Dim name2 As String = Infos.Path + "/" + FileHandler.Get_User(HS.AktUser.Text) + "/DB/" + name + ".INI"
-            Dim name3 As String = "AM" + Art
-            INIsave.DeletePrivateProfileSection(name3, 0, 0, name2)
+            Dim pfad As String = Infos.Path + "/" + FileHandler.Get_User(HS.AktUser.Text) + "/DB/" + name + ".INI"
+            INIsave.DeletePrivateProfileSection("AM" + Art, 0, 0, pfad)
             Return Nothing
         Catch ex As Exception
             Return ex.Message
@@ -238,30 +228,30 @@ Public Class LoginManager
         Dim sb As New Text.StringBuilder(1024)
         'Passwort auswertung
         INIRead.Lesen("AMPasswort", "Wert", "", sb, sb.Capacity, pfad)
-        Dim lang As String = sb.ToString
-        If lang = vbNullString Then lang = "NULL"
+        Dim ID_Passwort As String = sb.ToString
+        If ID_Passwort = vbNullString Then ID_Passwort = "NULL"
         sb.Clear()
         'Benutzername auswertung
         INIRead.Lesen("AMBenutzername", "Wert", "", sb, sb.Capacity, pfad)
-        Dim lang1 As String = sb.ToString
-        If lang1 = vbNullString Then lang1 = "NULL"
+        Dim ID_Benutzername As String = sb.ToString
+        If ID_Benutzername = vbNullString Then ID_Benutzername = "NULL"
         sb.Clear()
         'email auswertung
         INIRead.Lesen("AMEmail", "Wert", "", sb, sb.Capacity, pfad)
-        Dim lang2 As String = sb.ToString
-        If lang2 = vbNullString Then lang2 = "NULL"
+        Dim ID_Email As String = sb.ToString
+        If ID_Email = vbNullString Then ID_Email = "NULL"
         sb.Clear()
         'Infos auswertung
         INIRead.Lesen("AMInfos", "Wert", "", sb, sb.Capacity, pfad)
-        Dim lang3 As String = sb.ToString
-        If lang3 = vbNullString Then lang3 = "NULL"
+        Dim ID_Infos As String = sb.ToString
+        If ID_Infos = vbNullString Then ID_Infos = "NULL"
         sb.Clear()
 
-        If lang = "NULL" And lang1 = "NULL" And lang2 = "NULL" And lang3 = "NULL" Then
+        If ID_Passwort = "NULL" And ID_Benutzername = "NULL" And ID_Email = "NULL" And ID_Infos = "NULL" Then
             Return (ergebnis)
         Else
         End If
-        ergebnis.AddRange(New String() {lang, lang1, lang2, lang3})
+        ergebnis.AddRange(New String() {ID_Passwort, ID_Benutzername, ID_Email, ID_Infos})
         Return (ergebnis)
     End Function
 
@@ -384,14 +374,14 @@ Public Class LoginManager
     ''' <summary>
     ''' Fields that were never marked are copied to HS as Nothing.
     ''' </summary>
-    Private Sub load2()
+    Private Sub Save_New_Eintrag()
         FileHandler.Load_Ersteller()
         HS.Bezeichnung.Text = EName.Text
         HS.Ort.Text = Link.Text
         HS.Bezeichnung.Enabled = False
         HS.Benutzername.Text = Benutzername
         HS.Email.Text = Email
-        HS.Passwort.Text = Passworti
+        HS.Passwort.Text = Passwort
         HS.Infostxb.Text = ZInfos
         Me.Close()
     End Sub
@@ -402,17 +392,17 @@ Public Class LoginManager
         HS.Bezeichnung.Enabled = False
         HS.Benutzername.Text = Benutzername
         HS.Email.Text = Email
-        HS.Passwort.Text = Passworti
+        HS.Passwort.Text = Passwort
         HS.Infostxb.Text = ZInfos
         Me.Close()
     End Sub
     ''' <summary>
     ''' Only closes, because each marked field was already stored through the entry dialog.
     ''' </summary>
-    Private Sub load1()
+    Private Sub Save_Create_anmeldedata()
         Me.Close()
     End Sub
-    Private Sub load3()
+    Private Sub Save_Load_eintrag()
         Me.Close()
     End Sub
 End Class
