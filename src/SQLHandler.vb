@@ -11,7 +11,7 @@ Module SQLHandler
         GUITabelle.akt_tabelle()
 
     End Sub
-    Private Sub Connnect(IP As String, Datenbank As String, uid As String, pwd As String, port As String)
+    Private Sub Connect(IP As String, Datenbank As String, uid As String, pwd As String, port As String)
         Try
             SQLServer.Log.Text += vbNewLine + "Verbinde zu Server"
             Con = New MySqlConnection
@@ -29,7 +29,7 @@ Module SQLHandler
 
         End Try
     End Sub
-    Public Sub Deconnect()
+    Public Sub Disconnect()
         Try
             Con.Close()
             MsgBox("Verbindung geschlossen!", MsgBoxStyle.Information)
@@ -57,8 +57,8 @@ Module SQLHandler
 
         End Try
     End Function
-    Public Sub STart(IP As String, Datenbank As String, uid As String, pwd As String, port As String)
-        Connnect(IP, Datenbank, uid, pwd, port)
+    Public Sub Start(IP As String, Datenbank As String, uid As String, pwd As String, port As String)
+        Connect(IP, Datenbank, uid, pwd, port)
         Create_Table_Nutzer()
         Create_Table_Einträge()
 
@@ -121,7 +121,7 @@ Email varchar(255)
 
 
     End Sub
-    Public Function CreateEintrag(Name As String, Passwort As String, EMial As String, Ort As String, Infos As String, Owner As String, Zugriff As String, Benutzername As String) As Boolean
+    Public Function CreateEintrag(Name As String, Passwort As String, Email As String, Ort As String, Infos As String, Owner As String, Zugriff As String, Benutzername As String) As Boolean
 
         If Not Ping() Then
             Return Nothing
@@ -136,7 +136,7 @@ Email varchar(255)
             Dim cmd As New MySqlCommand(cmdstring, Con)
             Param(cmd, "@Name", Name)
             Param(cmd, "@Passwort", Passwort)
-            Param(cmd, "@Email", EMial)
+            Param(cmd, "@Email", Email)
             Param(cmd, "@Ort", Ort)
             Param(cmd, "@Infos", Infos)
             Param(cmd, "@Owner", Owner)
@@ -160,22 +160,22 @@ Email varchar(255)
         Einträge_List.AddRange(Get_Server_einträge())
         SQLServer.Log.Text += vbNewLine + "Abgleich: " + Now.ToShortTimeString + vbNewLine
 
-        For Each Eintraege As String In Accounts
+        For Each Account As String In Accounts
             Dim einträge As New List(Of String)
-            einträge.AddRange(GUITabelle.Get_einträge(Eintraege))
+            einträge.AddRange(GUITabelle.Get_einträge(Account))
 
             For Each eintrag As String In einträge
-                If Servereintrag_exist(Eintraege, eintrag) Then
+                If Servereintrag_exist(Account, eintrag) Then
                     'Eintrag existiert auf Server
-                    If vergleichen(Get_Infos_Out_Of_File_eintrag(Eintraege, eintrag), Infos_Out_OF_server_einträge(Eintraege, eintrag)) Then
+                    If vergleichen(Get_Infos_Out_Of_File_eintrag(Account, eintrag), Infos_Out_OF_server_einträge(Account, eintrag)) Then
                         'Nicht verändert
                         SQLServer.Log.Text += vbNewLine + "Nicht Verändert: " + eintrag
                     Else
                         'Eintrag exsitiert auf Server muss aber aktuallisiert werden
                         'Prüfen ob Update erlaubt ist
-                        If Check_If_Update_Is_OK(Eintraege) Then
+                        If Check_If_Update_Is_OK(Account) Then
                             SQLServer.Log.Text += vbNewLine + "Update Eintrag: " + eintrag
-                            Update_File_Eintrag(Eintraege, eintrag)
+                            Update_File_Eintrag(Account, eintrag)
 
                         End If
                     End If
@@ -183,11 +183,11 @@ Email varchar(255)
 
                     'Eintrag existiert nicht auf dem Server
                     'Prüfen ob Server update erlaubt ist
-                    If Check_If_Update_Is_OK(Eintraege) Then
+                    If Check_If_Update_Is_OK(Account) Then
 
                         SQLServer.Log.Text += vbNewLine + "Upload Eintrag: " + eintrag
                         Dim Entry() As String
-                        Entry = Get_Infos_Out_Of_File_eintrag(Eintraege, eintrag)
+                        Entry = Get_Infos_Out_Of_File_eintrag(Account, eintrag)
                         CreateEintrag(Entry(0), Entry(1), Entry(2), Entry(3), Entry(4), Entry(5), Entry(6), Entry(7))
 
                     End If
@@ -197,14 +197,14 @@ Email varchar(255)
         Next
 
 
-        For Each array As Array In Einträge_List
+        For Each Servereintrag As Array In Einträge_List
             Dim eintraege As New List(Of String)
-            Dim benutzer As String = array(1)
-            Dim eintrag As String = array(0)
+            Dim benutzer As String = Servereintrag(1)
+            Dim eintrag As String = Servereintrag(0)
             eintraege.AddRange(GUITabelle.Get_einträge(benutzer))
             If Not eintraege.Contains(eintrag) Then
 
-                SQLServer.Log.Text += vbNewLine & "Erstelle eintrag: " & array(0)
+                SQLServer.Log.Text += vbNewLine & "Erstelle eintrag: " & Servereintrag(0)
                 Update_File_Eintrag(benutzer, eintrag)
             End If
             eintraege.Clear()
@@ -284,7 +284,7 @@ Email varchar(255)
         End Try
 
     End Function
-    Public Function Update_eintrag(Name As String, Passwort As String, EMial As String, Ort As String, Infos As String, Owner As String, Zugriff As String, Benutzernamen As String) As Boolean
+    Public Function Update_eintrag(Name As String, Passwort As String, Email As String, Ort As String, Infos As String, Owner As String, Zugriff As String, Benutzernamen As String) As Boolean
         If Not Ping() Then
             Return Nothing
         End If
@@ -292,7 +292,7 @@ Email varchar(255)
             SQLServer.Log.Text += vbNewLine + "Update Account: " + Name
 
             Update_SQL_Eintrag("Passwort", Passwort, Owner, Name)
-            Update_SQL_Eintrag("Email", EMial, Owner, Name)
+            Update_SQL_Eintrag("Email", Email, Owner, Name)
             Update_SQL_Eintrag("Ort", Ort, Owner, Name)
             Update_SQL_Eintrag("Infos", Infos, Owner, Name)
             Update_SQL_Eintrag("Zugriff", Zugriff, Owner, Name)
@@ -399,10 +399,10 @@ Email varchar(255)
         Dim SQL_Datei As String = Get_Save_Path(Benutzer)
         Dim Info As String
         If Not My.Computer.FileSystem.FileExists(SQL_Datei & ".SQL") Then
-            Dim Builder As MsgBoxResult = MsgBox("    Server Administrator Rechte " + vbNewLine + " Wollen sie dem angegeben SQL Server für den Benutzer: " + Benutzer + " administrator Rechte geben? Durch diese Einstellung machen sie es möglich das Änderungen an dem Account: " + Benutzer + " von einem anderen PC getätigt werden können?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+            Dim Antwort As MsgBoxResult = MsgBox("    Server Administrator Rechte " + vbNewLine + " Wollen sie dem angegeben SQL Server für den Benutzer: " + Benutzer + " administrator Rechte geben? Durch diese Einstellung machen sie es möglich das Änderungen an dem Account: " + Benutzer + " von einem anderen PC getätigt werden können?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
             Using sw As System.IO.StreamWriter = System.IO.File.CreateText(SQL_Datei & ".SQL")
 
-                sw.WriteLine(Builder.ToString)
+                sw.WriteLine(Antwort.ToString)
 
             End Using
         End If
@@ -421,15 +421,14 @@ Email varchar(255)
     End Function
 
     Private Sub Update_File(Benutzer As String)
-        Dim Infos() As String
-        Infos = Infos_Out_OF_User(Benutzer)
+        Dim Daten() As String = Infos_Out_OF_User(Benutzer)
         Dim Pfad As String = Get_Save_Path(Benutzer)
-        INIsave.WritePrivateProfileString("Benutzername", "Wert", Verschlüsseln.Encrypt(Infos(0)), Pfad)
-        INIsave.WritePrivateProfileString("Passwort", "Wert", Infos(1), Pfad)
-        INIsave.WritePrivateProfileString("SFrage", "Wert", Infos(2), Pfad)
-        INIsave.WritePrivateProfileString("Santwort", "Wert", Infos(3), Pfad)
-        INIsave.WritePrivateProfileString("SBild", "Wert", Infos(4), Pfad)
-        INIsave.WritePrivateProfileString("Email", "Wert", Infos(5), Pfad)
+        INIsave.WritePrivateProfileString("Benutzername", "Wert", Verschlüsseln.Encrypt(Daten(0)), Pfad)
+        INIsave.WritePrivateProfileString("Passwort", "Wert", Daten(1), Pfad)
+        INIsave.WritePrivateProfileString("SFrage", "Wert", Daten(2), Pfad)
+        INIsave.WritePrivateProfileString("Santwort", "Wert", Daten(3), Pfad)
+        INIsave.WritePrivateProfileString("SBild", "Wert", Daten(4), Pfad)
+        INIsave.WritePrivateProfileString("Email", "Wert", Daten(5), Pfad)
         If Is_Banned(Benutzer) = "false" Then
             Runfile(Pfad & ".RUN")
         Else
@@ -441,19 +440,18 @@ Email varchar(255)
         End If
     End Sub
     Private Sub Update_File_Eintrag(Benutzer As String, Eintrag As String)
-        Dim Infos() As String
-        Infos = Infos_Out_OF_server_einträge(Benutzer, Eintrag)
+        Dim Daten() As String = Infos_Out_OF_server_einträge(Benutzer, Eintrag)
         Dim Pfad As String = Build_Eintrag_Pfad(Benutzer, Eintrag)
         If Not Liegt_In_DB_Ordner(Benutzer, Pfad) Then
             SQLServer.Log.Text += vbNewLine + "Ungültiger Eintrag: " + Eintrag
             Exit Sub
         End If
-        INIsave.WritePrivateProfileString("Benutzername", "Wert", Infos(7), Pfad)
-        INIsave.WritePrivateProfileString("Passwort", "Wert", Infos(1), Pfad)
-        INIsave.WritePrivateProfileString("Email", "Wert", Infos(2), Pfad)
-        INIsave.WritePrivateProfileString("Ort", "Wert", Infos(3), Pfad)
-        INIsave.WritePrivateProfileString("Infos", "Wert", Infos(4), Pfad)
-        INIsave.WritePrivateProfileString("Zugriff", "Wert", Infos(6), Pfad)
+        INIsave.WritePrivateProfileString("Benutzername", "Wert", Daten(7), Pfad)
+        INIsave.WritePrivateProfileString("Passwort", "Wert", Daten(1), Pfad)
+        INIsave.WritePrivateProfileString("Email", "Wert", Daten(2), Pfad)
+        INIsave.WritePrivateProfileString("Ort", "Wert", Daten(3), Pfad)
+        INIsave.WritePrivateProfileString("Infos", "Wert", Daten(4), Pfad)
+        INIsave.WritePrivateProfileString("Zugriff", "Wert", Daten(6), Pfad)
 
 
     End Sub
@@ -541,7 +539,7 @@ Email varchar(255)
         Dim cmd As New MySqlCommand(cmdstring, Con)
         Param(cmd, "@Username", Username)
         Dim r As MySqlDataReader = cmd.ExecuteReader
-        Dim ausgabe As String = r.HasRows
+        Dim ausgabe As Boolean = r.HasRows
         r.Close()
         r.Dispose()
         Return ausgabe
@@ -556,7 +554,7 @@ Email varchar(255)
             Param(cmd, "@Owner", Benutzer)
             Param(cmd, "@Name", Eintrag)
             Dim r As MySqlDataReader = cmd.ExecuteReader
-            Dim ausgabe As String = r.HasRows
+            Dim ausgabe As Boolean = r.HasRows
             r.Close()
             r.Dispose()
             Return ausgabe
@@ -670,8 +668,7 @@ Email varchar(255)
         INIRead.Lesen("Email", "Wert", "", sb, sb.Capacity, Pfad)
         Dim Email As String = sb.ToString()
         sb.Clear()
-        Dim Array = {Benutzername, Passwort, Frage, Antwort, Bild, Email}
-        Return Array
+        Return {Benutzername, Passwort, Frage, Antwort, Bild, Email}
     End Function
     Private Function Get_Infos_Out_Of_File_eintrag(Benutzername As String, Eintrag As String) As Array
         'Datei Infos Out of File
@@ -679,7 +676,7 @@ Email varchar(255)
 
         Dim sb As New System.Text.StringBuilder(1024)
         INIRead.Lesen("Benutzername", "Wert", "", sb, sb.Capacity, Pfad)
-        Dim BEnutzername_e As String = sb.ToString()
+        Dim Benutzername_Eintrag As String = sb.ToString()
         sb.Clear()
         INIRead.Lesen("Passwort", "Wert", "", sb, sb.Capacity, Pfad)
         Dim Passwort As String = sb.ToString()
@@ -696,12 +693,10 @@ Email varchar(255)
         INIRead.Lesen("Zugriff", "Wert", "", sb, sb.Capacity, Pfad)
         Dim Zugriff As String = sb.ToString()
         sb.Clear()
-        Dim Array = {Eintrag, Passwort, Email, Ort, Infos, Benutzername, Zugriff, BEnutzername_e}
-        Return Array
+        Return {Eintrag, Passwort, Email, Ort, Infos, Benutzername, Zugriff, Benutzername_Eintrag}
     End Function
-    Private Function Build_Eintrag_Pfad(Benutzer As String, Eintrag As String)
-        Dim Pfad = Path & "/" & Get_User(Benutzer) & "/DB/" & Eintrag & ".INI"
-        Return Pfad
+    Private Function Build_Eintrag_Pfad(Benutzer As String, Eintrag As String) As String
+        Return Path & "/" & Get_User(Benutzer) & "/DB/" & Eintrag & ".INI"
     End Function
     Private Function Liegt_In_DB_Ordner(Benutzer As String, Pfad As String) As Boolean
         Try

@@ -4,9 +4,9 @@ Public Class SQLServer
         If Is_possible() = False Then
             MsgBox("Bitte fülle alle Felder aus!", MsgBoxStyle.Exclamation)
         Else
-            ' If STart throws, Create_Save and Akt_ALL are skipped, so the settings are stored
-            ' only after STart returns.
-            SQLHandler.STart(Loginadresse.Text, Datenbank.Text, LoginName.Text, Loginpasswort.Text, ServerPort.Text)
+            ' If Start throws, Create_Save and Akt_ALL are skipped, so the settings are stored
+            ' only after Start returns.
+            SQLHandler.Start(Loginadresse.Text, Datenbank.Text, LoginName.Text, Loginpasswort.Text, ServerPort.Text)
             Create_Save()
             SQLHandler.Akt_ALL()
         End If
@@ -33,31 +33,11 @@ Public Class SQLServer
     ''' </summary>
     Private Sub Create_Save()
         Dim INIPath As String = Path + "/Ressourcen/SQL.INI"
-        Dim key As String = "UserID"
-        Dim Section As String = "Wert"
-        Dim value As String
-        value = Verschlüsseln.Encrypt(LoginName.Text)
-        INIsave.WritePrivateProfileString(key, Section, value, INIPath)
-
-        key = "Loginpasswort"
-        Section = "Wert"
-        value = Verschlüsseln.Encrypt(Loginpasswort.Text)
-        INIsave.WritePrivateProfileString(key, Section, value, INIPath)
-
-        key = "Loginadresse"
-        Section = "Wert"
-        value = Verschlüsseln.Encrypt(Loginadresse.Text)
-        INIsave.WritePrivateProfileString(key, Section, value, INIPath)
-
-        key = "ServerPort"
-        Section = "Wert"
-        value = Verschlüsseln.Encrypt(ServerPort.Text)
-        INIsave.WritePrivateProfileString(key, Section, value, INIPath)
-
-        key = "Datenbank"
-        Section = "Wert"
-        value = Verschlüsseln.Encrypt(Datenbank.Text)
-        INIsave.WritePrivateProfileString(key, Section, value, INIPath)
+        INIsave.WritePrivateProfileString("UserID", "Wert", Verschlüsseln.Encrypt(LoginName.Text), INIPath)
+        INIsave.WritePrivateProfileString("Loginpasswort", "Wert", Verschlüsseln.Encrypt(Loginpasswort.Text), INIPath)
+        INIsave.WritePrivateProfileString("Loginadresse", "Wert", Verschlüsseln.Encrypt(Loginadresse.Text), INIPath)
+        INIsave.WritePrivateProfileString("ServerPort", "Wert", Verschlüsseln.Encrypt(ServerPort.Text), INIPath)
+        INIsave.WritePrivateProfileString("Datenbank", "Wert", Verschlüsseln.Encrypt(Datenbank.Text), INIPath)
     End Sub
 
     ''' <summary>
@@ -196,7 +176,7 @@ Public Class SQLServer
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        SQLHandler.Deconnect()
+        SQLHandler.Disconnect()
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged

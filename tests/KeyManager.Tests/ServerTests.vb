@@ -85,7 +85,7 @@ Public Class ServerTests
             Assert.AreEqual(KeyManager.Verschlüsseln.Encrypt("anna@localhost"), Lesen("Email", Zweiter & "/Account/anna.INI"))
             Assert.AreEqual(KeyManager.Verschlüsseln.Encrypt("Neu!"), Lesen("Passwort", Zweiter & "/Einträge/anna/DB/Mail.INI"))
         Finally
-            KeyManager.SQLHandler.Deconnect()
+            KeyManager.SQLHandler.Disconnect()
             Warten()
             ' No connection at all, as after a restart.
             GetType(KeyManager.SQLHandler).GetField("Con", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
