@@ -28,7 +28,7 @@ Partial Class Starthilfe
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Gesanzahl = New System.Windows.Forms.Label()
         Me.Aktsite = New System.Windows.Forms.Label()
-        Me.BspSerververöffentlichen = New System.Windows.Forms.Button()
+        Me.Weiter = New System.Windows.Forms.Button()
         Me.Textlbl = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Ülbl = New System.Windows.Forms.Label()
@@ -58,7 +58,7 @@ Partial Class Starthilfe
         Me.Panel2.BackColor = System.Drawing.Color.White
         Me.Panel2.Controls.Add(Me.Gesanzahl)
         Me.Panel2.Controls.Add(Me.Aktsite)
-        Me.Panel2.Controls.Add(Me.BspSerververöffentlichen)
+        Me.Panel2.Controls.Add(Me.Weiter)
         Me.Panel2.Controls.Add(Me.Textlbl)
         Me.Panel2.Controls.Add(Me.Panel1)
         Me.Panel2.Controls.Add(Me.Ülbl)
@@ -95,21 +95,21 @@ Partial Class Starthilfe
         Me.Aktsite.TabIndex = 137
         Me.Aktsite.Text = "1"
         '
-        'BspSerververöffentlichen
+        'Weiter
         '
-        Me.BspSerververöffentlichen.BackColor = System.Drawing.Color.MediumSeaGreen
-        Me.BspSerververöffentlichen.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BspSerververöffentlichen.FlatAppearance.BorderSize = 0
-        Me.BspSerververöffentlichen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.BspSerververöffentlichen.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!)
-        Me.BspSerververöffentlichen.ForeColor = System.Drawing.Color.White
-        Me.BspSerververöffentlichen.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.BspSerververöffentlichen.Location = New System.Drawing.Point(642, 253)
-        Me.BspSerververöffentlichen.Name = "BspSerververöffentlichen"
-        Me.BspSerververöffentlichen.Size = New System.Drawing.Size(107, 23)
-        Me.BspSerververöffentlichen.TabIndex = 136
-        Me.BspSerververöffentlichen.Text = ">Weiter"
-        Me.BspSerververöffentlichen.UseVisualStyleBackColor = False
+        Me.Weiter.BackColor = System.Drawing.Color.MediumSeaGreen
+        Me.Weiter.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Weiter.FlatAppearance.BorderSize = 0
+        Me.Weiter.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Weiter.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!)
+        Me.Weiter.ForeColor = System.Drawing.Color.White
+        Me.Weiter.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Weiter.Location = New System.Drawing.Point(642, 253)
+        Me.Weiter.Name = "Weiter"
+        Me.Weiter.Size = New System.Drawing.Size(107, 23)
+        Me.Weiter.TabIndex = 136
+        Me.Weiter.Text = ">Weiter"
+        Me.Weiter.UseVisualStyleBackColor = False
         '
         'Textlbl
         '
@@ -195,7 +195,7 @@ Partial Class Starthilfe
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents Gesanzahl As System.Windows.Forms.Label
     Friend WithEvents Aktsite As System.Windows.Forms.Label
-    Friend WithEvents BspSerververöffentlichen As System.Windows.Forms.Button
+    Friend WithEvents Weiter As System.Windows.Forms.Button
     Friend WithEvents Textlbl As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Ülbl As System.Windows.Forms.Label

@@ -15,11 +15,11 @@ Public Class ProgrammTests
         Hilfe.Bild.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Hilfe.Bild, {EventArgs.Empty})
         Assert.AreSame(Hilfe.Bild.Image, Application.OpenForms.OfType(Of KeyManager.Bildwatcher).Single.Anzeige.Image)
         For Seite = 1 To 12
-            Hilfe.BspSerververöffentlichen.PerformClick()
+            Hilfe.Weiter.PerformClick()
         Next
         Assert.AreEqual("13", Hilfe.Aktsite.Text)
         Assert.IsFalse(MySettings.Default.Einführung)
-        Hilfe.BspSerververöffentlichen.PerformClick()
+        Hilfe.Weiter.PerformClick()
         Assert.IsTrue(MySettings.Default.Einführung)
         Assert.IsTrue(Hilfe.IsDisposed)
     End Sub
