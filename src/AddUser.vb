@@ -24,8 +24,8 @@ Module AddUser
             WritePrivateProfileString("SBild", "Wert", Verschlüsseln.Encrypt(AddAccount.Zahl.Text), Datei)
             WritePrivateProfileString("Email", "Wert", Verschlüsseln.Encrypt(AddAccount.Email.Text), Datei)
             Runfile(Datei & ".RUN")
-            Settings.Ride_Standart_Ini(AddAccount.Benutzernamen.Text)
-            Used_data.Ride_Benutzer(AddAccount.Benutzernamen.Text)
+            Settings.Write_Standard_Ini(AddAccount.Benutzernamen.Text)
+            Used_data.Write_Benutzer(AddAccount.Benutzernamen.Text)
             If Not My.Computer.FileSystem.DirectoryExists(Path & "/" & Get_User(AddAccount.Benutzernamen.Text) & "/DB/") Then
                 MkDir(Path & "/" & Get_User(AddAccount.Benutzernamen.Text) & "/DB/")
             End If
@@ -36,7 +36,7 @@ Module AddUser
             MsgBox("Fehler beim erstellen des Accounts! Fehler: " & ex.Message)
         End Try
     End Sub
-    Public Function get_SFrage_and_antowort(benutzer As String) As Array
+    Public Function get_SFrage_and_Antwort(benutzer As String) As Array
         Dim retur As New Text.StringBuilder(1024)
         Dim Datei As String = Get_Save_Path(benutzer)
         Lesen("SFrage", "Wert", "", retur, retur.Capacity, Datei)

@@ -1,7 +1,6 @@
 Imports KeyManager.INIRead
 Imports KeyManager.INIsave
 Imports System.IO
-Imports System.Data.SqlClient
 Imports MySql.Data.MySqlClient
 
 Module FileHandler
@@ -63,8 +62,8 @@ Module FileHandler
             ' errors, so a failed copy does not stop this write.
             WritePrivateProfileString("Zugriff", "Wert", Verschlüsseln.Encrypt(get_Zugriff_String), Pfad)
             'Dialogfeld
-            Used_data.Ride_Benutzernamen(HS.Benutzername.Text)
-            Used_data.Ride_Email(HS.Email.Text)
+            Used_data.Write_Benutzernamen(HS.Benutzername.Text)
+            Used_data.Write_Email(HS.Email.Text)
             MsgBox("Eintrag Gespeichert!", MsgBoxStyle.Information)
             ' The server is only updated when it already holds this entry. The local save has been
             ' confirmed to the user before this runs.
@@ -188,25 +187,25 @@ Module FileHandler
     ''' Returns Ort as stored, without decrypting.
     ''' </summary>
     Public Function Get_Link(Name As String, Benutzer As String)
-        Dim Outpsun As New System.Text.StringBuilder(1024)
+        Dim Wert As New System.Text.StringBuilder(1024)
         Dim File As String = Infos.Path & "/" & Get_User(Benutzer) & "/DB/" & Name & ".INI"
-        INIRead.Lesen("Ort", "Wert", "", Outpsun, Outpsun.Capacity, File)
-        Dim OutputString As String = Outpsun.ToString
-        Outpsun.Clear()
+        INIRead.Lesen("Ort", "Wert", "", Wert, Wert.Capacity, File)
+        Dim OutputString As String = Wert.ToString
+        Wert.Clear()
         Return OutputString
     End Function
 
     Public Sub ReadFile(Name As String, Benutzer As String)
         Try
 
-            Dim Outpsun As New System.Text.StringBuilder(1024)
+            Dim Wert As New System.Text.StringBuilder(1024)
             HS.Bezeichnung.Text = Name
             Dim File As String = Infos.Path & "/" & Get_User(Benutzer) & "/DB/" & Name & ".INI"
 
             'Get Access:
-            INIRead.Lesen("Zugriff", "Wert", "", Outpsun, Outpsun.Capacity, File)
-            Dim Access As String = Verschlüsseln.Decrypt(Outpsun.ToString)
-            Outpsun.Clear()
+            INIRead.Lesen("Zugriff", "Wert", "", Wert, Wert.Capacity, File)
+            Dim Access As String = Verschlüsseln.Decrypt(Wert.ToString)
+            Wert.Clear()
             ' Checked before any secret field is filled. Only the name shown in Bezeichnung has
             ' been set at this point.
             If Has_Rights_To_Read(Access) = False Then
@@ -216,25 +215,25 @@ Module FileHandler
             Set_Zugriff(Access)
             HS.Inhaber.Text = Benutzer
             'Benutzername
-            INIRead.Lesen("Benutzername", "Wert", "", Outpsun, Outpsun.Capacity, File)
-            HS.Benutzername.Text = Verschlüsseln.Decrypt(Outpsun.ToString)
-            Outpsun.Clear()
+            INIRead.Lesen("Benutzername", "Wert", "", Wert, Wert.Capacity, File)
+            HS.Benutzername.Text = Verschlüsseln.Decrypt(Wert.ToString)
+            Wert.Clear()
             'Passwort
-            INIRead.Lesen("Passwort", "Wert", "", Outpsun, Outpsun.Capacity, File)
-            HS.Passwort.Text = Verschlüsseln.Decrypt(Outpsun.ToString)
-            Outpsun.Clear()
+            INIRead.Lesen("Passwort", "Wert", "", Wert, Wert.Capacity, File)
+            HS.Passwort.Text = Verschlüsseln.Decrypt(Wert.ToString)
+            Wert.Clear()
             'Email
-            INIRead.Lesen("Email", "Wert", "", Outpsun, Outpsun.Capacity, File)
-            HS.Email.Text = Verschlüsseln.Decrypt(Outpsun.ToString)
-            Outpsun.Clear()
+            INIRead.Lesen("Email", "Wert", "", Wert, Wert.Capacity, File)
+            HS.Email.Text = Verschlüsseln.Decrypt(Wert.ToString)
+            Wert.Clear()
             'Ort
-            INIRead.Lesen("Ort", "Wert", "", Outpsun, Outpsun.Capacity, File)
-            HS.Ort.Text = Outpsun.ToString
-            Outpsun.Clear()
+            INIRead.Lesen("Ort", "Wert", "", Wert, Wert.Capacity, File)
+            HS.Ort.Text = Wert.ToString
+            Wert.Clear()
             'Infos
-            INIRead.Lesen("Infos", "Wert", "", Outpsun, Outpsun.Capacity, File)
-            HS.Infostxb.Text = Verschlüsseln.Decrypt(Outpsun.ToString)
-            Outpsun.Clear()
+            INIRead.Lesen("Infos", "Wert", "", Wert, Wert.Capacity, File)
+            HS.Infostxb.Text = Verschlüsseln.Decrypt(Wert.ToString)
+            Wert.Clear()
 
             'Logopfad
             HS.Bild.Text = Load_Pic(Name, Benutzer)
@@ -296,7 +295,7 @@ Module FileHandler
         End If
     End Function
 
-    Private Function Get_Zufriff() As List(Of String)
+    Private Function Get_Zugriff() As List(Of String)
         Dim NewSet As New List(Of String)
         For Each user In HS.Zugriff.CheckedItems
             NewSet.Add(user.ToString)
@@ -336,7 +335,7 @@ Module FileHandler
     ''' </summary>
     Private Function get_Zugriff_String() As String
         Dim Output As String
-        For Each Line As String In Get_Zufriff()
+        For Each Line As String In Get_Zugriff()
             Output = Output & Line & "|"
         Next
         If Output = Nothing Then
@@ -346,7 +345,7 @@ Module FileHandler
     End Function
 
     Private Function IS_Inhaber_Zugriff(inhaber As String) As Boolean
-        For Each Line As String In Get_Zufriff()
+        For Each Line As String In Get_Zugriff()
             If inhaber = Line Then
                 Return True
             End If

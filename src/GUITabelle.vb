@@ -84,15 +84,15 @@ Module GUITabelle
     ''' <returns>Anzeige des ContextMenüs</returns>
     Public Function Eintrag_Context(ByVal name As String, ByVal browser As Boolean, ByVal Host As String) As ContextMenuStrip
         Dim context As New ContextMenuStrip()
-        Dim kick As Boolean
+        Dim Hat_Anmeldeseite As Boolean
 
-        ' kick is true when login data already exists for this entry. It decides whether
+        ' Hat_Anmeldeseite is true when login data already exists for this entry. It decides whether
         ' "Hinzufügen" or "Bearbeiten" is offered. Remove(0, 1) drops the leading "/" of the path,
         ' so "/Admin" gives the owner "Admin".
         If LoginManager.Exist_Anmeldedata(name, HS.AktPfad.Text.Remove(0, 1)).Count = 0 Then
-            kick = False
+            Hat_Anmeldeseite = False
         Else
-            kick = True
+            Hat_Anmeldeseite = True
         End If
 
         If browser = True Then
@@ -117,7 +117,7 @@ Module GUITabelle
                                     End Sub
 
         ' Exactly one of the two login page items appears, and only for browser entries.
-        If kick = False And browser = True Then
+        If Hat_Anmeldeseite = False And browser = True Then
             'Create Browseranmeldeseite!
             Dim anmeldseite As New ToolStripMenuItem()
             anmeldseite.Text = "Anmeldeseite Hinzufügen"
@@ -128,7 +128,7 @@ Module GUITabelle
                                           End Sub
         End If
 
-        If kick = True And browser = True Then
+        If Hat_Anmeldeseite = True And browser = True Then
             'Edit Browseranmeldeseite!
             Dim anmeldseite As New ToolStripMenuItem()
             anmeldseite.Text = "Anmeldeseite Bearbeiten"
@@ -407,7 +407,7 @@ Module GUITabelle
     ''' Lädt die Vordefinierten Icons in die Liste
     ''' </summary>
     ''' <param name="target">Target ListView</param>
-    Private Function INI_Bild_anfang(target As ListView)
+    Private Sub INI_Bild_anfang(target As ListView)
         'Bild erstellen und zuweisen!
 
         Dim map As New ImageList
@@ -416,14 +416,14 @@ Module GUITabelle
         map.Images.Add("image", My.Resources.Admin_52px) 'Norm (Computer, Laptop Bild!)
         map.Images.Add("image", My.Resources.icons8_Key_64px)
         target.SmallImageList = map
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Sucht Vorhandene Images raus und lädt die Images in die Liste
     ''' </summary>
     ''' <param name="target">Listview in die sie Eingefügt werden sollen (DB)</param>
     ''' <param name="Liste">Liste der Passwörter</param>
-    Private Function INI_Bild_einträge(target As ListView, Liste As List(Of String), benutzer As String)
+    Private Sub INI_Bild_einträge(target As ListView, Liste As List(Of String), benutzer As String)
         'Bild erstellen und zuweisen!
 
         Dim map As New ImageList
@@ -446,5 +446,5 @@ Module GUITabelle
         Dim Alt As ImageList = target.SmallImageList
         target.SmallImageList = map
         Alt?.Dispose()
-    End Function
+    End Sub
 End Module

@@ -48,7 +48,7 @@ Partial Public Class HS
     Private Sub AktUser_TextChanged(sender As Object, e As EventArgs) Handles AktUser.TextChanged
         ' "---" marks that no user is active, so no user file is loaded for it.
         If Not AktUser.Text = "---" Then
-            Used_data.Ride_Benutzer(AktUser.Text)
+            Used_data.Write_Benutzer(AktUser.Text)
         End If
     End Sub
 

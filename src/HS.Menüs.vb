@@ -14,7 +14,7 @@ Partial Public Class HS
         Hotkey_Passwort.Value = Keys.P Or Keys.Control
         Hotkey_Mail.Value = Keys.M Or Keys.Control
         Hotkey_Save.Value = Keys.S Or Keys.Control
-        Hotkey_Serach.Value = Keys.F Or Keys.Control
+        Hotkey_Search.Value = Keys.F Or Keys.Control
     End Sub
 
     Sub Hotkey_Link_Pressed() Handles Hotkey_Link.Pressed
@@ -40,7 +40,7 @@ Partial Public Class HS
     Sub Hotkey_Save_Pressed() Handles Hotkey_Save.Pressed
         Savefile()
     End Sub
-    Sub Hotkey_Serach_Pressed() Handles Hotkey_Serach.Pressed
+    Sub Hotkey_Search_Pressed() Handles Hotkey_Search.Pressed
         ' Ctrl+F searches for the clipboard text as a link, not for the search box text.
         Show_Einträge_Suche_Link(My.Computer.Clipboard.GetText)
     End Sub
@@ -51,7 +51,7 @@ Partial Public Class HS
         If My.Settings.StartSQL = True Then
             SQLServer.readout()
             If SQLServer.Is_possible = True Then
-                SQLHandler.STart(SQLServer.Loginadresse.Text, SQLServer.Datenbank.Text, SQLServer.LoginName.Text, SQLServer.Loginpasswort.Text, SQLServer.ServerPort.Text)
+                SQLHandler.Start(SQLServer.Loginadresse.Text, SQLServer.Datenbank.Text, SQLServer.LoginName.Text, SQLServer.Loginpasswort.Text, SQLServer.ServerPort.Text)
                 Akt_All()
             End If
         End If
@@ -252,11 +252,11 @@ Partial Public Class HS
 
     End Sub
 
-    Private Sub Label10_Click(sender As Object, e As EventArgs) Handles AktUser.Click
+    Private Sub AktUser_Click(sender As Object, e As EventArgs) Handles AktUser.Click
         Context_Menü_system()
     End Sub
 
-    Private Sub Label10_MouseEnter(sender As Object, e As EventArgs) Handles AktUser.MouseEnter
+    Private Sub AktUser_MouseEnter(sender As Object, e As EventArgs) Handles AktUser.MouseEnter
         Panel3.BackColor = Color.LightSteelBlue
     End Sub
 
@@ -614,7 +614,7 @@ Partial Public Class HS
 
     End Sub
 
-    Private Sub Panel2_DragDrop(sender As Object, e As DragEventArgs) Handles iconp.DragDrop
+    Private Sub iconp_DragDrop(sender As Object, e As DragEventArgs) Handles iconp.DragDrop
         ' With autoconvert True, data that cannot become a bitmap yields Nothing, which clears the
         ' picture. Bild.Text is not changed here, unlike when a file is picked.
         Dim final As Drawing.Bitmap = CType(e.Data.GetData(DataFormats.Bitmap, True), System.Drawing.Bitmap)

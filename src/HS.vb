@@ -11,7 +11,7 @@ Partial Public Class HS
     Public WithEvents Hotkey_Passwort As Hotkey = New Hotkey()
     Public WithEvents Hotkey_Mail As Hotkey = New Hotkey()
     Public WithEvents Hotkey_Save As Hotkey = New Hotkey()
-    Public WithEvents Hotkey_Serach As Hotkey = New Hotkey()
+    Public WithEvents Hotkey_Search As Hotkey = New Hotkey()
 
     Private components As System.ComponentModel.IContainer
     Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
@@ -63,17 +63,13 @@ Partial Public Class HS
     ''' index 1.
     ''' </summary>
     Sub Get_Parameter()
-        Dim args() As String = Environment.GetCommandLineArgs().ToArray()
+        Dim args() As String = Environment.GetCommandLineArgs()
 
-        ' Counts the options after the program path. "KeyManager.exe -StartMinimized" gives two
-        ' elements, so args2 is 1; with no options it is 0 and nothing changes.
-        Dim args2 = CInt(args.Count) - 1
+        ' "KeyManager.exe -StartMinimized" gives two elements; with no options there is one and
+        ' nothing changes.
+        If args.Length > 1 Then
 
-        If args2 >= 1 Then
-
-            Dim Count = CInt(args.Count) - 1
-
-            For i = 1 To Count
+            For i = 1 To args.Length - 1
 
                 ' Each option is compared in turn, and the match is exact and case-sensitive.
                 If args(i) = "-StartMinimized" Then

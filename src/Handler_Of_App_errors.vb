@@ -1,25 +1,23 @@
 Imports System.Net
 Imports System.Net.Mail
-Imports MySql.Data.MySqlClient
 Imports System.Threading
-Imports System.Net.WebRequestMethods
 
 Public Class Handler_Of_App_errors
     Dim Fehlerb As String
     Dim anhänge As New List(Of String)
-    Private Sub Programmfehler_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Handler_Of_App_errors_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 
-    Public Sub showerror(Beschreibung As String, Moduletarget As String, Source As String, Exeption As String)
+    Public Sub showerror(Beschreibung As String, Moduletarget As String, Source As String, Ausnahme As String)
 
         ' Senden puts this text in the mail body. If showerror was never called, the body holds
         ' only the date and the fixed sentence.
-        Fehlerb = "Fehler Beschreibung: " & Beschreibung & vbCrLf & vbCrLf & "Fehler aufgetreten in: " & Source & vbCrLf & "Fehler in Modul: " & Moduletarget & vbCrLf & "Fehler exeption: " & Exeption & vbCrLf & vbCrLf & "Der Entwickler entschuldigt sich für alle unanehmlichkeiten"
+        Fehlerb = "Fehler Beschreibung: " & Beschreibung & vbCrLf & vbCrLf & "Fehler aufgetreten in: " & Source & vbCrLf & "Fehler in Modul: " & Moduletarget & vbCrLf & "Fehler exeption: " & Ausnahme & vbCrLf & vbCrLf & "Der Entwickler entschuldigt sich für alle unanehmlichkeiten"
         Bericht1.Text = Fehlerb
     End Sub
 
-    Private Sub Programmfehler_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
+    Private Sub Handler_Of_App_errors_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
 
     End Sub
 
@@ -48,12 +46,12 @@ Public Class Handler_Of_App_errors
                 Thread.Sleep(200)
                 Using Smtpput = New SmtpClient(Infos.SMTPServer)
                     Smtpput.Port = Infos.SMTPPort
-                    Smtpput.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.E)
+                    Smtpput.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.SMTPPasswort)
                     Smtpput.EnableSsl = True
                     Smtpput.Send(Nachricht)
                 End Using
             End Using
-            MsgBox("Der Fehlerbericht wurde versendet! Wir danken ihnen dass sie uns dabei unterstützen das Programm weiter zu verbessern. Sollten die Probleme weiterhin bestehen kontaktieren sie bitte den Support ", 64 + 0, vbNullString)
+            MsgBox("Der Fehlerbericht wurde versendet! Wir danken ihnen dass sie uns dabei unterstützen das Programm weiter zu verbessern. Sollten die Probleme weiterhin bestehen kontaktieren sie bitte den Support ", MsgBoxStyle.Information, vbNullString)
             Me.Enabled = True
             Me.Close()
         Catch ex As Exception
@@ -63,14 +61,14 @@ Public Class Handler_Of_App_errors
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Dim o As New OpenFileDialog
-        o.Title = "Wähle einen oder mehrere Screenhots oder Logs aus"
-        o.Multiselect = True
-        If o.ShowDialog = DialogResult.OK Then
-            For Each iz As String In o.FileNames
+        Dim Dialog As New OpenFileDialog
+        Dialog.Title = "Wähle einen oder mehrere Screenhots oder Logs aus"
+        Dialog.Multiselect = True
+        If Dialog.ShowDialog = DialogResult.OK Then
+            For Each Datei As String In Dialog.FileNames
                 ' Paths are not checked for duplicates, so a file picked twice is attached twice.
                 ' A cancelled dialog leaves the list unchanged.
-                anhänge.Add(iz)
+                anhänge.Add(Datei)
             Next
         End If
         ' Filled item by item: a ListBox with SelectionMode None takes no DataSource under Mono.

@@ -44,7 +44,7 @@ Public NotInheritable Class Hotkey
                 ' The whole key value is the hotkey ID, and its low 16 bits are the key code.
                 ' Ctrl+F5 is &H20074, giving ID &H20074, key &H74 and modifiers 2. A failed
                 ' registration shows a message and leaves no ID to release.
-                If (RegisterHotKey(Handle, _Value, Modifiers, (_Value And 65535)) = 0) Then
+                If (RegisterHotKey(Handle, _Value, Modifiers, (_Value And Keys.KeyCode)) = 0) Then
                     MsgBox("Hotkeys können nicht verwendet werden! Globale Hotkeys sind schon regestriert durch eine andere app", MsgBoxStyle.Exclamation)
                     _Value = 0
                 End If

@@ -29,7 +29,7 @@ Module Infos
     ''' <summary>
     ''' The password of the SMTP account.
     ''' </summary>
-    Public ReadOnly Property E As String
+    Public ReadOnly Property SMTPPasswort As String
         Get
             Return My.Settings.SMTPPasswort
         End Get

@@ -22,7 +22,7 @@ Partial Public Class Login
         End If
     End Sub
 
-    Private Function Set_Daten(benutzer As String)
+    Private Sub Set_Daten(benutzer As String)
         Dim SavePath As String = Get_Save_Path(benutzer)
         Try
             Dim Buffer As New System.Text.StringBuilder(1024)
@@ -43,7 +43,7 @@ Partial Public Class Login
         Catch ex As Exception
             MsgBox("Fehler beim Auslesen! Fehler: " & ex.Message, MsgBoxStyle.Critical)
         End Try
-    End Function
+    End Sub
 
     Private Sub Check_Auto_Login(Benutzernamen As String)
         If Not (Akt_Save_PW = Nothing Or Akt_Save_SAntwort = Nothing Or Akt_save_SBild = Nothing Or Akt_save_User = Nothing) Then
@@ -102,17 +102,17 @@ Partial Public Class Login
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Else
-            Dim Temp_anz As Integer = CInt(Fehlversuche.Text)
-            Temp_anz -= 1
-            MsgBox("Deine Angaben waren nicht richtig! Login Fehlgeschlagen! Fehlerversuche übrig: " & CStr(Temp_anz), MsgBoxStyle.Critical)
-            If Temp_anz = 0 Then
+            Dim Übrige_Versuche As Integer = CInt(Fehlversuche.Text)
+            Übrige_Versuche -= 1
+            MsgBox("Deine Angaben waren nicht richtig! Login Fehlgeschlagen! Fehlerversuche übrig: " & CStr(Übrige_Versuche), MsgBoxStyle.Critical)
+            If Übrige_Versuche = 0 Then
                 Me.DialogResult = DialogResult.No
                 Me.Close()
                 ReturnRunfile(Get_Save_Path(AktUser) & ".RUN")
                 SQLHandler.set_Banned(AktUser)
                 MsgBox("Der Account " & AktUser & " wurde gesperrt! ", MsgBoxStyle.Critical)
             Else
-                Fehlversuche.Text = CStr(Temp_anz)
+                Fehlversuche.Text = CStr(Übrige_Versuche)
             End If
         End If
     End Sub
@@ -135,9 +135,9 @@ Partial Public Class Login
         Dim Buffer As New System.Text.StringBuilder(1024)
         Dim SaveFile As String = Get_Save_Path(Benutzer)
         INIRead.Lesen("Passwort", "Wert", "", Buffer, Buffer.Capacity, SaveFile)
-        Dim PW As String = Buffer.ToString
-        Dim TPW As String = Verschlüsseln.GetMD5FromString(passwort)
-        If PW = TPW Then
+        Dim Passwort_Hash As String = Buffer.ToString
+        Dim Eingabe_Hash As String = Verschlüsseln.GetMD5FromString(passwort)
+        If Passwort_Hash = Eingabe_Hash Then
             checkPW = True
         Else
             checkPW = False
@@ -151,9 +151,9 @@ Partial Public Class Login
             Dim Buffer As New System.Text.StringBuilder(1024)
             Dim SaveFile As String = Get_Save_Path(Benutzer)
             INIRead.Lesen("Santwort", "Wert", "", Buffer, Buffer.Capacity, SaveFile)
-            Dim SFRAGE As String = Buffer.ToString
-            Dim TSFRAGE As String = Verschlüsseln.GetMD5FromString(Insertv)
-            If SFRAGE = TSFRAGE Then
+            Dim SAntwort_Hash As String = Buffer.ToString
+            Dim Eingabe_Hash As String = Verschlüsseln.GetMD5FromString(Insertv)
+            If SAntwort_Hash = Eingabe_Hash Then
                 Return True
             Else
                 Return False
@@ -168,9 +168,9 @@ Partial Public Class Login
             Dim Buffer As New System.Text.StringBuilder(1024)
             Dim SaveFile As String = Get_Save_Path(Benutzer)
             INIRead.Lesen("SBild", "Wert", "", Buffer, Buffer.Capacity, SaveFile)
-            Dim SIMG As String = Buffer.ToString
-            Dim TSIMG As String = Verschlüsseln.Encrypt(insertv)
-            If SIMG = TSIMG Then
+            Dim SBild_Wert As String = Buffer.ToString
+            Dim Eingabe_Wert As String = Verschlüsseln.Encrypt(insertv)
+            If SBild_Wert = Eingabe_Wert Then
                 Return True
             Else
                 Return False
@@ -191,21 +191,21 @@ Partial Public Class Login
     End Sub
 
     Private Sub Set_Bilder(gewaehltesBild As String)
-        Dim temp_Bildersammlung As New List(Of String)
-        temp_Bildersammlung.AddRange(SBild.Get_Bilder())
+        Dim Bildersammlung As New List(Of String)
+        Bildersammlung.AddRange(SBild.Get_Bilder())
         SBilder.Clear()
 
-        Dim outp_bilder As New List(Of String)
-        Dim r As New Random
-        Dim rvalue1 As Integer
-        While outp_bilder.Count < 5
-            rvalue1 = r.Next(0, temp_Bildersammlung.Count)
-            If Not IO.Path.GetFileName(temp_Bildersammlung(rvalue1)) = gewaehltesBild And Not outp_bilder.Contains(IO.Path.GetFileName(temp_Bildersammlung(rvalue1))) Then
-                outp_bilder.Add(IO.Path.GetFileName(temp_Bildersammlung(rvalue1)))
+        Dim Auswahl As New List(Of String)
+        Dim Zufall As New Random
+        Dim Zufallsindex As Integer
+        While Auswahl.Count < 5
+            Zufallsindex = Zufall.Next(0, Bildersammlung.Count)
+            If Not IO.Path.GetFileName(Bildersammlung(Zufallsindex)) = gewaehltesBild And Not Auswahl.Contains(IO.Path.GetFileName(Bildersammlung(Zufallsindex))) Then
+                Auswahl.Add(IO.Path.GetFileName(Bildersammlung(Zufallsindex)))
             End If
         End While
-        outp_bilder.Add(gewaehltesBild)
-        SBilder.AddRange(ArrRnd(outp_bilder.ToArray))
+        Auswahl.Add(gewaehltesBild)
+        SBilder.AddRange(ArrRnd(Auswahl.ToArray))
     End Sub
 
     Public Function ArrRnd(ByRef sArray() As String)
@@ -277,14 +277,13 @@ Partial Public Class Login
 
     Function IS_Possible_to_open(Benutzer As String) As Boolean
         Try
-            Dim SaveFile As String = Get_Save_Path(Benutzer)
-            Dim TMP As String
+            Dim Zeile As String
             Using Reader As IO.StreamReader = IO.File.OpenText(Get_Save_Path(Benutzer) & ".RUN")
                 Do While Reader.Peek >= 0
-                    TMP = Reader.ReadLine
+                    Zeile = Reader.ReadLine
                 Loop
             End Using
-            If Not TMP = Verschlüsseln.Encrypt("access") Then
+            If Not Zeile = Verschlüsseln.Encrypt("access") Then
                 MsgBox("Dieser Account wurde gesperrt, warscheinlich weil die Anzahl an falschen Angaben überschritten wurde! Nur ein Aministrator kann den Account freigeben!", MsgBoxStyle.Critical)
                 Return False
             Else

@@ -4,46 +4,41 @@ Public Class Print
         PrintPreviewControl1.Document = PrintDocument1
     End Sub
     Private Function Get_Infos_Out(Benutzer As String, Name As String) As Array
-        Try
-            Dim RET As New System.Text.StringBuilder(1024)
-            Dim File As String = Infos.Path & "/" & FileHandler.Get_User(Benutzer) & "/DB/" & Name & ".INI"
-            INIRead.Lesen("Zugriff", "Wert", "", RET, RET.Capacity, File)
-            Dim Zugriff As String = Verschlüsseln.Decrypt(RET.ToString)
-            RET.Clear()
-            Dim Zugriffe As String() = Zugriff.Split("|"c)
-            Dim Zugriff_Out As String = ""
-            For Each item In Zugriffe
-                Zugriff_Out += item + ", "
-            Next
-            INIRead.Lesen("Benutzername", "Wert", "", RET, RET.Capacity, File)
-            Dim Benutzername As String = Verschlüsseln.Decrypt(RET.ToString)
-            RET.Clear()
-            INIRead.Lesen("Passwort", "Wert", "", RET, RET.Capacity, File)
-            Dim Passwort As String = Verschlüsseln.Decrypt(RET.ToString)
-            RET.Clear()
-            INIRead.Lesen("Email", "Wert", "", RET, RET.Capacity, File)
-            Dim Email As String = Verschlüsseln.Decrypt(RET.ToString)
-            RET.Clear()
-            INIRead.Lesen("Ort", "Wert", "", RET, RET.Capacity, File)
-            Dim Ort As String = RET.ToString
-            RET.Clear()
-            INIRead.Lesen("Infos", "Wert", "", RET, RET.Capacity, File)
-            Dim Info As String = Verschlüsseln.Decrypt(RET.ToString)
-            RET.Clear()
-            Dim DateiInfo As New IO.FileInfo(File)
-            Dim Date1 As String = CStr(DateiInfo.CreationTime)
-            Dim Date2 As String = CStr(DateiInfo.LastWriteTime)
-            Return {Zugriff_Out, Benutzername, Passwort, Email, Ort, Info, Date1, Date2}
-        Catch ex As Exception
-            Throw
-        End Try
-        Return Nothing
+        Dim Wert As New System.Text.StringBuilder(1024)
+        Dim File As String = Infos.Path & "/" & FileHandler.Get_User(Benutzer) & "/DB/" & Name & ".INI"
+        INIRead.Lesen("Zugriff", "Wert", "", Wert, Wert.Capacity, File)
+        Dim Zugriff As String = Verschlüsseln.Decrypt(Wert.ToString)
+        Wert.Clear()
+        Dim Zugriffe As String() = Zugriff.Split("|"c)
+        Dim Zugriff_Out As String = ""
+        For Each item In Zugriffe
+            Zugriff_Out += item + ", "
+        Next
+        INIRead.Lesen("Benutzername", "Wert", "", Wert, Wert.Capacity, File)
+        Dim Benutzername As String = Verschlüsseln.Decrypt(Wert.ToString)
+        Wert.Clear()
+        INIRead.Lesen("Passwort", "Wert", "", Wert, Wert.Capacity, File)
+        Dim Passwort As String = Verschlüsseln.Decrypt(Wert.ToString)
+        Wert.Clear()
+        INIRead.Lesen("Email", "Wert", "", Wert, Wert.Capacity, File)
+        Dim Email As String = Verschlüsseln.Decrypt(Wert.ToString)
+        Wert.Clear()
+        INIRead.Lesen("Ort", "Wert", "", Wert, Wert.Capacity, File)
+        Dim Ort As String = Wert.ToString
+        Wert.Clear()
+        INIRead.Lesen("Infos", "Wert", "", Wert, Wert.Capacity, File)
+        Dim Info As String = Verschlüsseln.Decrypt(Wert.ToString)
+        Wert.Clear()
+        Dim DateiInfo As New IO.FileInfo(File)
+        Dim Erstellt As String = CStr(DateiInfo.CreationTime)
+        Dim Geändert As String = CStr(DateiInfo.LastWriteTime)
+        Return {Zugriff_Out, Benutzername, Passwort, Email, Ort, Info, Erstellt, Geändert}
     End Function
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
             For Each Index In HS.DB.SelectedIndices
                 Dim Name As String = HS.DB.Items.Item(Index).Text
-                Dim RET As String() = Get_Infos_Out(HS.AktPfad.Text.Remove(0, 1), Name)
+                Dim Daten As String() = Get_Infos_Out(HS.AktPfad.Text.Remove(0, 1), Name)
                 ' Create fonts.
                 Dim Font1 As New Font("Time New Roman", 18)
                 Dim Font2 As New Font("Time New Roman", 14)
@@ -54,30 +49,30 @@ Public Class Print
                 Startpy += 25
                 e.Graphics.DrawString("Speicherort/URL: ", Font3, Brushes.CornflowerBlue, 100, Startpy + 25)
                 Startpy += 25
-                e.Graphics.DrawString(RET(4), Font3, Brushes.Black, 100, Startpy + 25)
+                e.Graphics.DrawString(Daten(4), Font3, Brushes.Black, 100, Startpy + 25)
                 Startpy += 25
                 e.Graphics.DrawString("Email: ", Font3, Brushes.CornflowerBlue, 100, Startpy + 25)
                 Startpy += 25
-                e.Graphics.DrawString(RET(3), Font3, Brushes.Black, 100, Startpy + 25)
+                e.Graphics.DrawString(Daten(3), Font3, Brushes.Black, 100, Startpy + 25)
                 Startpy += 25
                 e.Graphics.DrawString("Zusatzinfos: ", Font3, Brushes.CornflowerBlue, 100, Startpy + 25)
                 Startpy += 25
-                e.Graphics.DrawString(RET(5), Font3, Brushes.Black, 100, Startpy + 25)
+                e.Graphics.DrawString(Daten(5), Font3, Brushes.Black, 100, Startpy + 25)
                 Startpy += 25
                 e.Graphics.DrawString("Zugriffsrechte(Accounts): ", Font3, Brushes.CornflowerBlue, 100, Startpy + 25)
                 Startpy += 25
-                e.Graphics.DrawString(RET(0), Font3, Brushes.Black, 100, Startpy + 25)
+                e.Graphics.DrawString(Daten(0), Font3, Brushes.Black, 100, Startpy + 25)
                 Startpy += 25
                 e.Graphics.DrawString("Passwort: ", Font3, Brushes.CornflowerBlue, 100, Startpy + 25)
                 Startpy += 25
-                e.Graphics.DrawString(RET(2), Font3, Brushes.Black, 100, Startpy + 25)
+                e.Graphics.DrawString(Daten(2), Font3, Brushes.Black, 100, Startpy + 25)
                 Startpy += 25
                 Startpy += 25
                 e.Graphics.DrawString("Dateiinfo: ", Font2, Brushes.CornflowerBlue, 100, Startpy + 25)
                 Startpy += 25
-                e.Graphics.DrawString("Erstellt: " & RET(6), Font3, Brushes.Black, 100, Startpy + 25)
+                e.Graphics.DrawString("Erstellt: " & Daten(6), Font3, Brushes.Black, 100, Startpy + 25)
                 Startpy += 25
-                e.Graphics.DrawString("Zuletzt geändert: " & RET(7), Font3, Brushes.Black, 100, Startpy + 25)
+                e.Graphics.DrawString("Zuletzt geändert: " & Daten(7), Font3, Brushes.Black, 100, Startpy + 25)
                 Startpy += 25
                 e.Graphics.DrawString("Gedruckt mit KeyManager: " & Now.ToShortDateString & " " & Now.ToShortTimeString, Font3, Brushes.Black, 100, Startpy + 25)
                 Font1.Dispose() : Font2.Dispose() : Font3.Dispose()

@@ -61,7 +61,7 @@ Public Class Settings
                 CheckBox4.Checked.ToString, CheckBox5.Checked.ToString, CheckBox6.Checked.ToString,
                 CheckBox7.Checked.ToString, CheckBox8.Checked.ToString}
 
-            Ride_Settings(Werte, HS.AktUser.Text)
+            Write_Settings(Werte, HS.AktUser.Text)
             MsgBox("Einstellungen wurden gespeichert!", MsgBoxStyle.Information)
 
             Close()
@@ -79,15 +79,15 @@ Public Class Settings
     ''' <summary>
     ''' Overwrites all eleven values with the defaults, not just the missing ones.
     ''' </summary>
-    Public Sub Ride_Standart_Ini(Benutzer As String)
+    Public Sub Write_Standard_Ini(Benutzer As String)
         Dim Werte() As String =
             {Get_default_Wert(0), Get_default_Wert(1), Get_default_Wert(2),
             Get_default_Wert(3), Get_default_Wert(4), Get_default_Wert(5), Get_default_Wert(6),
             Get_default_Wert(7), Get_default_Wert(8), Get_default_Wert(9), Get_default_Wert(10)}
-        Ride_Settings(Werte, Benutzer)
+        Write_Settings(Werte, Benutzer)
     End Sub
 
-    Public Sub Ride_Settings(Werte As Array, Benutzer As String)
+    Public Sub Write_Settings(Werte As Array, Benutzer As String)
 
         ' WritePrivateProfileString does not create folders, so the folder must exist before the
         ' first write.
@@ -106,7 +106,7 @@ Public Class Settings
     ''' <summary>
     ''' The index order must match the control order used in Settings_Load and StartLogin_Click.
     ''' </summary>
-    Public Function Get_default_Wert(Index As Object) As String
+    Public Function Get_default_Wert(Index As Integer) As String
 
         Select Case Index
             Case 0
@@ -153,7 +153,7 @@ Public Class Settings
     ''' </summary>
     Public Function Read_Setting(Index As Integer, Benutzer As String) As Object
         If My.Computer.FileSystem.FileExists(pfad(Benutzer)) = False Then
-            Ride_Standart_Ini(Benutzer)
+            Write_Standard_Ini(Benutzer)
         End If
 
         Try
@@ -163,7 +163,7 @@ Public Class Settings
         End Try
     End Function
 
-    Private Sub Ride_One_Setting(Index As Integer, benutzer As String)
+    Private Sub Write_One_Setting(Index As Integer, benutzer As String)
         ' Sections are 1-based, so index 0 is written to section "1".
         INIsave.WritePrivateProfileString((Index + 1).ToString, "Wert", Verschlüsseln.Encrypt(Get_default_Wert(Index)), pfad(benutzer))
     End Sub
@@ -192,7 +192,7 @@ Public Class Settings
         For i = 1 To Settings_Count Step 1
             INIRead.Lesen(i.ToString, "Wert", "", Wert, Wert.Capacity, pfad(Benutzer))
             If Wert.ToString = Nothing Then
-                Ride_One_Setting(i - 1, Benutzer)
+                Write_One_Setting(i - 1, Benutzer)
             End If
         Next
     End Sub

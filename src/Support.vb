@@ -20,7 +20,7 @@ Public Class Support
             Nachricht.Body = "Antwort an: " & Antwortadresse.Text & vbCrLf & vbCrLf & Nachrichtentext.Text
             Dim Smtpput = New SmtpClient(Infos.SMTPServer)
             Smtpput.Port = Infos.SMTPPort
-            Smtpput.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.E)
+            Smtpput.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.SMTPPasswort)
             Smtpput.EnableSsl = True
             Smtpput.Send(Nachricht)
             MsgBox("Ihre Nachricht wurde an den Support versendet!", MsgBoxStyle.Information)

@@ -22,24 +22,24 @@ Public Class Used_data
             Init_Views(DB)
             ' The image list is rebuilt on every show call.
             INI_Bild_anfang(DB)
-            Dim Sec() As String = INIsave.GetSectionNames(IniPath)
+            Dim Abschnitte() As String = INIsave.GetSectionNames(IniPath)
 
             Dim Section As New List(Of Array)
-            For Each Ini As String In Sec
+            For Each Abschnitt As String In Abschnitte
                 Try
-                    Dim sbBuf As New Text.StringBuilder(1024)
+                    Dim Wert As New Text.StringBuilder(1024)
 
 
-                    Dim Anzahl_ As Integer
-                    INIRead.Lesen(Ini, "Anzahl", "", sbBuf, sbBuf.Capacity, IniPath)
-                    If sbBuf.ToString <> Nothing Then
+                    Dim Anzahl As Integer
+                    INIRead.Lesen(Abschnitt, "Anzahl", "", Wert, Wert.Capacity, IniPath)
+                    If Wert.ToString <> Nothing Then
 
                         ' A count that is not numeric throws here, and the inner Try then drops
                         ' only this section. If the key is missing, the count stays 0.
-                        Anzahl_ = sbBuf.ToString
+                        Anzahl = Wert.ToString
                     End If
 
-                    Dim Data() As String = {Ini, Anzahl_}
+                    Dim Data() As String = {Abschnitt, Anzahl}
                     Section.Add(Data)
                 Catch ex As Exception
                 End Try
@@ -99,22 +99,22 @@ Public Class Used_data
             IniPath = Path & "/Used_Data/App_User.INI"
             Init_Views(DB)
             INI_Bild_anfang(DB)
-            Dim Sec() As String = INIsave.GetSectionNames(IniPath)
+            Dim Abschnitte() As String = INIsave.GetSectionNames(IniPath)
 
             Dim Section As New List(Of Array)
-            For Each Ini As String In Sec
+            For Each Abschnitt As String In Abschnitte
                 Try
-                    Dim sbBuf As New Text.StringBuilder(1024)
+                    Dim Wert As New Text.StringBuilder(1024)
 
 
-                    Dim Anzahl_ As Integer
-                    INIRead.Lesen(Ini, "Anzahl", "", sbBuf, sbBuf.Capacity, IniPath)
-                    If sbBuf.ToString <> Nothing Then
+                    Dim Anzahl As Integer
+                    INIRead.Lesen(Abschnitt, "Anzahl", "", Wert, Wert.Capacity, IniPath)
+                    If Wert.ToString <> Nothing Then
 
-                        Anzahl_ = sbBuf.ToString
+                        Anzahl = Wert.ToString
                     End If
 
-                    Dim Data() As String = {Ini, Anzahl_}
+                    Dim Data() As String = {Abschnitt, Anzahl}
                     Section.Add(Data)
                 Catch ex As Exception
                 End Try
@@ -180,22 +180,22 @@ Public Class Used_data
             IniPath = Path & "/Used_Data/Email.INI"
             Init_Views(DB)
             INI_Bild_anfang(DB)
-            Dim Sec() As String = INIsave.GetSectionNames(IniPath)
+            Dim Abschnitte() As String = INIsave.GetSectionNames(IniPath)
 
             Dim Section As New List(Of Array)
-            For Each Ini As String In Sec
+            For Each Abschnitt As String In Abschnitte
                 Try
-                    Dim sbBuf As New Text.StringBuilder(1024)
+                    Dim Wert As New Text.StringBuilder(1024)
 
 
-                    Dim Anzahl_ As Integer
-                    INIRead.Lesen(Ini, "Anzahl", "", sbBuf, sbBuf.Capacity, IniPath)
-                    If sbBuf.ToString <> Nothing Then
+                    Dim Anzahl As Integer
+                    INIRead.Lesen(Abschnitt, "Anzahl", "", Wert, Wert.Capacity, IniPath)
+                    If Wert.ToString <> Nothing Then
 
-                        Anzahl_ = sbBuf.ToString
+                        Anzahl = Wert.ToString
                     End If
 
-                    Dim Data() As String = {Ini, Anzahl_}
+                    Dim Data() As String = {Abschnitt, Anzahl}
                     Section.Add(Data)
                 Catch ex As Exception
                 End Try
@@ -239,7 +239,7 @@ Public Class Used_data
             MsgBox("Data kann nicht geladen werden. Fehler: " & ex.Message)
         End Try
     End Sub
-    Public Sub Ride_Benutzernamen(Benutzernamen As String)
+    Public Sub Write_Benutzernamen(Benutzernamen As String)
         Try
             Dim IniPath As String
 
@@ -252,20 +252,20 @@ Public Class Used_data
 
             End If
 
-            Dim sbBuf As New Text.StringBuilder(1024)
+            Dim Wert As New Text.StringBuilder(1024)
 
 
-            Dim Anzahl_ As Integer
-            INIRead.Lesen(Encrypt(Benutzernamen), "Anzahl", "", sbBuf, sbBuf.Capacity, IniPath)
-            If sbBuf.ToString <> Nothing Then
+            Dim Anzahl As Integer
+            INIRead.Lesen(Encrypt(Benutzernamen), "Anzahl", "", Wert, Wert.Capacity, IniPath)
+            If Wert.ToString <> Nothing Then
 
-                Anzahl_ = sbBuf.ToString
+                Anzahl = Wert.ToString
             End If
-            sbBuf.Clear()
+            Wert.Clear()
 
             ' The section name is the encrypted name, which is why the show methods decrypt for
             ' display. A name's first use writes 1.
-            INIsave.WritePrivateProfileString(Encrypt(Benutzernamen), "Anzahl", Anzahl_ + 1, IniPath)
+            INIsave.WritePrivateProfileString(Encrypt(Benutzernamen), "Anzahl", Anzahl + 1, IniPath)
 
 
         Catch ex As Exception
@@ -288,7 +288,7 @@ Public Class Used_data
         INIsave.WritePrivateProfileString(Section, Key, Nothing, INIFile)
 
     End Sub
-    Public Sub Ride_Benutzer(Benutzernamen As String)
+    Public Sub Write_Benutzer(Benutzernamen As String)
         Try
             Dim IniPath As String
 
@@ -299,25 +299,25 @@ Public Class Used_data
 
             End If
 
-            Dim sbBuf As New Text.StringBuilder(1024)
+            Dim Wert As New Text.StringBuilder(1024)
 
 
-            Dim Anzahl_ As Integer
-            INIRead.Lesen(Encrypt(Benutzernamen), "Anzahl", "", sbBuf, sbBuf.Capacity, IniPath)
-            If sbBuf.ToString <> Nothing Then
+            Dim Anzahl As Integer
+            INIRead.Lesen(Encrypt(Benutzernamen), "Anzahl", "", Wert, Wert.Capacity, IniPath)
+            If Wert.ToString <> Nothing Then
 
-                Anzahl_ = sbBuf.ToString
+                Anzahl = Wert.ToString
             End If
-            sbBuf.Clear()
+            Wert.Clear()
 
-            INIsave.WritePrivateProfileString(Encrypt(Benutzernamen), "Anzahl", Anzahl_ + 1, IniPath)
+            INIsave.WritePrivateProfileString(Encrypt(Benutzernamen), "Anzahl", Anzahl + 1, IniPath)
 
 
         Catch ex As Exception
 
         End Try
     End Sub
-    Public Sub Ride_Email(Benutzernamen As String)
+    Public Sub Write_Email(Benutzernamen As String)
         Try
             Dim IniPath As String
 
@@ -328,18 +328,18 @@ Public Class Used_data
 
             End If
 
-            Dim sbBuf As New Text.StringBuilder(1024)
+            Dim Wert As New Text.StringBuilder(1024)
 
 
-            Dim Anzahl_ As Integer
-            INIRead.Lesen(Encrypt(Benutzernamen), "Anzahl", "", sbBuf, sbBuf.Capacity, IniPath)
-            If sbBuf.ToString <> Nothing Then
+            Dim Anzahl As Integer
+            INIRead.Lesen(Encrypt(Benutzernamen), "Anzahl", "", Wert, Wert.Capacity, IniPath)
+            If Wert.ToString <> Nothing Then
 
-                Anzahl_ = sbBuf.ToString
+                Anzahl = Wert.ToString
             End If
-            sbBuf.Clear()
+            Wert.Clear()
 
-            INIsave.WritePrivateProfileString(Encrypt(Benutzernamen), "Anzahl", Anzahl_ + 1, IniPath)
+            INIsave.WritePrivateProfileString(Encrypt(Benutzernamen), "Anzahl", Anzahl + 1, IniPath)
 
 
         Catch ex As Exception
@@ -350,7 +350,7 @@ Public Class Used_data
     ''' The order of Images.Add fixes the indices 0, 1 and 2 that the show methods use. All images
     ''' share one key, so they are addressed by index only.
     ''' </summary>
-    Private Function INI_Bild_anfang(target As ListView)
+    Private Sub INI_Bild_anfang(target As ListView)
 
         Dim ImageListBig As New ImageList
         ImageListBig.ImageSize = New Size(30, 30)
@@ -358,7 +358,7 @@ Public Class Used_data
         ImageListBig.Images.Add("image", My.Resources.Message_Filled_48px)
         ImageListBig.Images.Add("image", My.Resources.User_Male_52px)
         target.SmallImageList = ImageListBig
-    End Function
+    End Sub
 
     Private Sub DB_SelectedIndexChanged(sender As Object, e As EventArgs) Handles DB.SelectedIndexChanged
 

@@ -17,16 +17,16 @@ Module resetsperre
     Private Function resetkey(File As String, User As String) As Boolean
         Try
             If Not IO.Path.GetExtension(File) = ".INI" Then Return False
-            Dim RET As New System.Text.StringBuilder(1024)
-            INIRead.Lesen("Client", "Wert", "", RET, RET.Capacity, File)
-            Dim CLientUID As String = RET.ToString
-            RET.Clear()
-            INIRead.Lesen("Aussteller", "Wert", "", RET, RET.Capacity, File)
-            Dim AUS As String = RET.ToString
-            RET.Clear()
-            Dim MC As String = GetMD5FromString(User)
-            Dim AC As String = GetMD5FromString("Admin")
-            If CLientUID = MC And AUS = AC Then
+            Dim Wert As New System.Text.StringBuilder(1024)
+            INIRead.Lesen("Client", "Wert", "", Wert, Wert.Capacity, File)
+            Dim Client As String = Wert.ToString
+            Wert.Clear()
+            INIRead.Lesen("Aussteller", "Wert", "", Wert, Wert.Capacity, File)
+            Dim Aussteller As String = Wert.ToString
+            Wert.Clear()
+            Dim Client_Hash As String = GetMD5FromString(User)
+            Dim Admin_Hash As String = GetMD5FromString("Admin")
+            If Client = Client_Hash And Aussteller = Admin_Hash Then
                 Runfile(Get_Save_Path(User) & ".RUN")
                 INIsave.WritePrivateProfileString("Aussteller", "Wert", GetMD5FromString("Verbraucht"), File)
                 MsgBox("Account wurde entsperrt!", vbInformation)
@@ -41,29 +41,27 @@ Module resetsperre
     End Function
     Public Sub resetpw(benutzer As String)
         Try
-            Dim li As String() = get_SFrage_and_antowort(benutzer) 'Index 0 = frage, Index1 = antwort
-            Dim F As String = li(0)
-            Dim A As String = li(1)
-            Dim Antwort As String = GetMD5FromString(InputBox(F))
-            If Not Antwort = A Then
+            Dim Frage_und_Antwort As String() = get_SFrage_and_Antwort(benutzer) 'Index 0 = frage, Index1 = antwort
+            Dim Antwort As String = GetMD5FromString(InputBox(Frage_und_Antwort(0)))
+            If Not Antwort = Frage_und_Antwort(1) Then
                 MsgBox("Zugriff verweigert, Antwort stimmt nicht überein!", vbCritical)
                 Exit Sub
             End If
-            Dim r As String = RandomString(12)
+            Dim Neues_Passwort As String = RandomString(12)
             Using MI As New MailMessage
                 MI.From = New MailAddress(SMTPMail) 'Absender
                 MI.To.Add(Get_Email(benutzer)) 'Empfänger
                 MI.Subject = "Passwort Zurücksetzen -KeyManager"
-                MI.Body = "Ihr Passwort für den Benutzer: " & benutzer & " wurde am " & Now.ToShortDateString & " um " & Now.ToShortTimeString & " zurückgesetzt! Ihr neues Passwort lautet: " & r & vbNewLine & "Diese Email wurde automatisch versendet! Bitte antworten sie nicht auf diese Email"
+                MI.Body = "Ihr Passwort für den Benutzer: " & benutzer & " wurde am " & Now.ToShortDateString & " um " & Now.ToShortTimeString & " zurückgesetzt! Ihr neues Passwort lautet: " & Neues_Passwort & vbNewLine & "Diese Email wurde automatisch versendet! Bitte antworten sie nicht auf diese Email"
                 Threading.Thread.Sleep(200)
                 Using SMTP As New SmtpClient(SMTPServer)
                     SMTP.Port = SMTPPort
-                    SMTP.Credentials = New System.Net.NetworkCredential(SMTPMail, E)
+                    SMTP.Credentials = New System.Net.NetworkCredential(SMTPMail, SMTPPasswort)
                     SMTP.EnableSsl = True
                     SMTP.Send(MI)
                 End Using
             End Using
-            Set_Passwort(benutzer, r)
+            Set_Passwort(benutzer, Neues_Passwort)
             If Settings.Read_Setting(3, benutzer) = True Then
                 If Login.IS_Possible_to_open(benutzer) = False Then
                     Runfile(Get_Save_Path(benutzer) & ".RUN")
@@ -90,7 +88,7 @@ Module resetsperre
                 Threading.Thread.Sleep(200)
                 Using SMTP As New SmtpClient(SMTPServer)
                     SMTP.Port = SMTPPort
-                    SMTP.Credentials = New System.Net.NetworkCredential(SMTPMail, E)
+                    SMTP.Credentials = New System.Net.NetworkCredential(SMTPMail, SMTPPasswort)
                     SMTP.EnableSsl = True
                     SMTP.Send(MI)
                 End Using

@@ -45,7 +45,7 @@ Public Class EintragTests
         CollectionAssert.AreEquivalent({"Bank", "Mail"}, Tabelle)
         Assert.AreEqual("Einträge gefunden: 2", Haupt.Status.Text)
         Dim Werte As String() = {"True", "False", "False", "True", "True", "True", "False", "True", "True", "True", "False"}
-        MyProject.Forms.Settings.Ride_Settings(Werte, "anna")
+        MyProject.Forms.Settings.Write_Settings(Werte, "anna")
         Konto_anlegen("bert", "b", "b")
         Haupt.AktPfad.Text = "/"
         Antworte(OK)

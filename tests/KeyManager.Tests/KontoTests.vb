@@ -90,7 +90,7 @@ Public Class KontoTests
         Neuer_Ordner()
         Dim Bild As String = Konto_anlegen("anna", "Geheim1!", "blau")
         Dim Werte As String() = {"False", "True", "False", "True", "False", "True", "False", "True", "True", "True", "False"}
-        MyProject.Forms.Settings.Ride_Settings(Werte, "anna")
+        MyProject.Forms.Settings.Write_Settings(Werte, "anna")
         Antworte(Anmelden("Geheim1!", Bild, "blau"))
         Assert.IsTrue(Haupt.Try_Login())
         Dim Vorher As Integer = Gesehen.Count

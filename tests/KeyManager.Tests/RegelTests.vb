@@ -17,9 +17,9 @@ Public Class RegelTests
     <Test>
     Public Sub Kontozähler_löschen_entfernt_nur_den_einen_Schlüssel()
         Dim Daten = MyProject.Forms.Used_data
-        Daten.Ride_Benutzer("anna")
-        Daten.Ride_Benutzer("anna")
-        Daten.Ride_Benutzer("bert")
+        Daten.Write_Benutzer("anna")
+        Daten.Write_Benutzer("anna")
+        Daten.Write_Benutzer("bert")
         Dim Datei As String = Ordner & "/Used_Data/App_User.INI"
         Dim Wert As New Text.StringBuilder(1024)
         KeyManager.INIRead.Lesen(KeyManager.Verschlüsseln.Encrypt("anna"), "Anzahl", "", Wert, Wert.Capacity, Datei)
