@@ -3,16 +3,16 @@ Imports System.Runtime.InteropServices
 
 Module AveriaSans
 
-    Private _SF As PrivateFontCollection = Nothing
+    Private _Schriften As PrivateFontCollection = Nothing
 
     Public ReadOnly Property GetInstance(ByVal Size As Single, ByVal style As FontStyle) As Font
         Get
-            If _SF Is Nothing Then
+            If _Schriften Is Nothing Then
                 LoadFont()
             End If
             ' A font of the family installed on the system is used where there is one: Mono's
             ' libgdiplus draws a PrivateFontCollection's fonts as boxes.
-            Dim Familie As FontFamily = _SF.Families(0)
+            Dim Familie As FontFamily = _Schriften.Families(0)
             For Each Installiert As FontFamily In New InstalledFontCollection().Families
                 If Installiert.Name = Familie.Name Then Familie = Installiert
             Next
@@ -22,11 +22,11 @@ Module AveriaSans
 
     Private Sub LoadFont()
         Try
-            _SF = New PrivateFontCollection
+            _Schriften = New PrivateFontCollection
             Dim fontMemPointer As IntPtr = Marshal.AllocCoTaskMem(My.Resources.AveriaSans_Regular.Length)
             Marshal.Copy(My.Resources.AveriaSans_Regular, 0, fontMemPointer, My.Resources.AveriaSans_Regular.Length)
             ' The collection reads the font from this memory as long as it lives, so it is not freed.
-            _SF.AddMemoryFont(fontMemPointer, My.Resources.AveriaSans_Regular.Length)
+            _Schriften.AddMemoryFont(fontMemPointer, My.Resources.AveriaSans_Regular.Length)
         Catch ex As Exception
 
         End Try

@@ -2,15 +2,15 @@ Public Class Create_Anmeldedata
     Private Sub Create_Anmeldedata_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
-    Public Sub Show_New_Entry(Art As String, Titelv As String, Id As String, name As String, tabindex As String, host As String, htmlo As String, Inhalt As String)
+    Public Sub Show_New_Entry(Art As String, Eintrag As String, Id As String, name As String, tabindex As String, host As String, Html As String, Inhalt As String)
         Titel.Text = "Setze Eingabefeld für '" + Art + "'"
-        Textmsg.Text = "Name: " + name + vbNewLine + "ID: " + Id + vbNewLine + "Tabindex: " + tabindex + vbNewLine + "Host: " + host + vbNewLine + "Html: " + htmlo
+        Textmsg.Text = "Name: " + name + vbNewLine + "ID: " + Id + vbNewLine + "Tabindex: " + tabindex + vbNewLine + "Host: " + host + vbNewLine + "Html: " + Html
         Show()
         ' Each call adds another handler, so a second call on one form makes a single click run
         ' both.
         AddHandler save.Click, Sub()
                                    Try
-                                       Dim data = Path + "/" + Get_User(HS.AktUser.Text) + "/DB/" + Titelv + ".INI"
+                                       Dim data = Path + "/" + Get_User(HS.AktUser.Text) + "/DB/" + Eintrag + ".INI"
                                        ' Section "AM" plus the kind holds the field ID; the
                                        ' section named by the kind alone holds the encrypted
                                        ' content.

@@ -617,8 +617,7 @@ Partial Public Class HS
     Private Sub iconp_DragDrop(sender As Object, e As DragEventArgs) Handles iconp.DragDrop
         ' With autoconvert True, data that cannot become a bitmap yields Nothing, which clears the
         ' picture. Bild.Text is not changed here, unlike when a file is picked.
-        Dim final As Drawing.Bitmap = CType(e.Data.GetData(DataFormats.Bitmap, True), System.Drawing.Bitmap)
-        iconp.Image = final
+        iconp.Image = e.Data.GetData(DataFormats.Bitmap, True)
     End Sub
 
     Private Sub iconp_DragEnter(sender As Object, e As DragEventArgs) Handles iconp.DragEnter

@@ -3,7 +3,7 @@ Imports System.Net.Mail
 Imports System.Threading
 
 Public Class Handler_Of_App_errors
-    Dim Fehlerb As String
+    Dim Fehlerbericht As String
     Dim anhänge As New List(Of String)
     Private Sub Handler_Of_App_errors_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -13,8 +13,8 @@ Public Class Handler_Of_App_errors
 
         ' Senden puts this text in the mail body. If showerror was never called, the body holds
         ' only the date and the fixed sentence.
-        Fehlerb = "Fehler Beschreibung: " & Beschreibung & vbCrLf & vbCrLf & "Fehler aufgetreten in: " & Source & vbCrLf & "Fehler in Modul: " & Moduletarget & vbCrLf & "Fehler exeption: " & Ausnahme & vbCrLf & vbCrLf & "Der Entwickler entschuldigt sich für alle unanehmlichkeiten"
-        Bericht1.Text = Fehlerb
+        Fehlerbericht = "Fehler Beschreibung: " & Beschreibung & vbCrLf & vbCrLf & "Fehler aufgetreten in: " & Source & vbCrLf & "Fehler in Modul: " & Moduletarget & vbCrLf & "Fehler exeption: " & Ausnahme & vbCrLf & vbCrLf & "Der Entwickler entschuldigt sich für alle unanehmlichkeiten"
+        Bericht1.Text = Fehlerbericht
     End Sub
 
     Private Sub Handler_Of_App_errors_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
@@ -37,18 +37,18 @@ Public Class Handler_Of_App_errors
                 Nachricht.Subject = "Fehlerbericht-KeyManager"
 
 
-                Nachricht.Body = Date.Today & " Ein neuer Fehlerbericht wurde erstellt: " & Fehlerb
+                Nachricht.Body = Date.Today & " Ein neuer Fehlerbericht wurde erstellt: " & Fehlerbericht
                 For Each anhang In anhänge
                     ' A missing or locked file throws here and goes to the Catch, so nothing is sent.
                     Nachricht.Attachments.Add(New Attachment(anhang))
                 Next
 
                 Thread.Sleep(200)
-                Using Smtpput = New SmtpClient(Infos.SMTPServer)
-                    Smtpput.Port = Infos.SMTPPort
-                    Smtpput.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.SMTPPasswort)
-                    Smtpput.EnableSsl = True
-                    Smtpput.Send(Nachricht)
+                Using SMTP = New SmtpClient(Infos.SMTPServer)
+                    SMTP.Port = Infos.SMTPPort
+                    SMTP.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.SMTPPasswort)
+                    SMTP.EnableSsl = True
+                    SMTP.Send(Nachricht)
                 End Using
             End Using
             MsgBox("Der Fehlerbericht wurde versendet! Wir danken ihnen dass sie uns dabei unterstützen das Programm weiter zu verbessern. Sollten die Probleme weiterhin bestehen kontaktieren sie bitte den Support ", MsgBoxStyle.Information, vbNullString)

@@ -144,7 +144,7 @@ Partial Public Class Login
         End If
     End Function
 
-    Private Function checkSFrage(Benutzer As String, Insertv As String) As Boolean
+    Private Function checkSFrage(Benutzer As String, Eingabe As String) As Boolean
         If Settings.Read_Setting(8, Benutzer) = False Then
             Return True
         Else
@@ -152,7 +152,7 @@ Partial Public Class Login
             Dim SaveFile As String = Get_Save_Path(Benutzer)
             INIRead.Lesen("Santwort", "Wert", "", Buffer, Buffer.Capacity, SaveFile)
             Dim SAntwort_Hash As String = Buffer.ToString
-            Dim Eingabe_Hash As String = Verschlüsseln.GetMD5FromString(Insertv)
+            Dim Eingabe_Hash As String = Verschlüsseln.GetMD5FromString(Eingabe)
             If SAntwort_Hash = Eingabe_Hash Then
                 Return True
             Else
@@ -161,7 +161,7 @@ Partial Public Class Login
         End If
     End Function
 
-    Private Function checkSBild(Benutzer As String, insertv As String) As Boolean
+    Private Function checkSBild(Benutzer As String, Eingabe As String) As Boolean
         If Settings.Read_Setting(7, Benutzer) = False Then
             Return True
         Else
@@ -169,7 +169,7 @@ Partial Public Class Login
             Dim SaveFile As String = Get_Save_Path(Benutzer)
             INIRead.Lesen("SBild", "Wert", "", Buffer, Buffer.Capacity, SaveFile)
             Dim SBild_Wert As String = Buffer.ToString
-            Dim Eingabe_Wert As String = Verschlüsseln.Encrypt(insertv)
+            Dim Eingabe_Wert As String = Verschlüsseln.Encrypt(Eingabe)
             If SBild_Wert = Eingabe_Wert Then
                 Return True
             Else

@@ -18,11 +18,11 @@ Public Class Support
             Nachricht.ReplyToList.Add(Antwortadresse.Text)
             Nachricht.Subject = "Support-KeyManager"
             Nachricht.Body = "Antwort an: " & Antwortadresse.Text & vbCrLf & vbCrLf & Nachrichtentext.Text
-            Dim Smtpput = New SmtpClient(Infos.SMTPServer)
-            Smtpput.Port = Infos.SMTPPort
-            Smtpput.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.SMTPPasswort)
-            Smtpput.EnableSsl = True
-            Smtpput.Send(Nachricht)
+            Dim SMTP = New SmtpClient(Infos.SMTPServer)
+            SMTP.Port = Infos.SMTPPort
+            SMTP.Credentials = New NetworkCredential(Infos.SMTPMail, Infos.SMTPPasswort)
+            SMTP.EnableSsl = True
+            SMTP.Send(Nachricht)
             MsgBox("Ihre Nachricht wurde an den Support versendet!", MsgBoxStyle.Information)
             Me.Close()
         Catch ex As Exception
