@@ -42,7 +42,7 @@ Partial Class AddAccount
         Me.Label10 = New System.Windows.Forms.Label()
         Me.SAntwort = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
-        Me.Login_Login = New System.Windows.Forms.Button()
+        Me.Hinzufügen = New System.Windows.Forms.Button()
         Me.Zahl = New System.Windows.Forms.Label()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
@@ -262,22 +262,22 @@ Partial Class AddAccount
         Me.Button1.Text = "Bild wählen"
         Me.Button1.UseVisualStyleBackColor = False
         '
-        'Login_Login
+        'Hinzufügen
         '
-        Me.Login_Login.BackColor = System.Drawing.SystemColors.ControlDark
-        Me.Login_Login.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Login_Login.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Login_Login.FlatAppearance.BorderSize = 0
-        Me.Login_Login.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Login_Login.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold)
-        Me.Login_Login.ForeColor = System.Drawing.SystemColors.Control
-        Me.Login_Login.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.Login_Login.Location = New System.Drawing.Point(160, 709)
-        Me.Login_Login.Name = "Login_Login"
-        Me.Login_Login.Size = New System.Drawing.Size(206, 39)
-        Me.Login_Login.TabIndex = 168
-        Me.Login_Login.Text = "Hinzufügen"
-        Me.Login_Login.UseVisualStyleBackColor = False
+        Me.Hinzufügen.BackColor = System.Drawing.SystemColors.ControlDark
+        Me.Hinzufügen.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Hinzufügen.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Hinzufügen.FlatAppearance.BorderSize = 0
+        Me.Hinzufügen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Hinzufügen.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold)
+        Me.Hinzufügen.ForeColor = System.Drawing.SystemColors.Control
+        Me.Hinzufügen.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.Hinzufügen.Location = New System.Drawing.Point(160, 709)
+        Me.Hinzufügen.Name = "Hinzufügen"
+        Me.Hinzufügen.Size = New System.Drawing.Size(206, 39)
+        Me.Hinzufügen.TabIndex = 168
+        Me.Hinzufügen.Text = "Hinzufügen"
+        Me.Hinzufügen.UseVisualStyleBackColor = False
         '
         'Zahl
         '
@@ -451,7 +451,7 @@ Partial Class AddAccount
         Me.Controls.Add(Me.Safety)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Zahl)
-        Me.Controls.Add(Me.Login_Login)
+        Me.Controls.Add(Me.Hinzufügen)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.PictureBox3)
         Me.Controls.Add(Me.PictureBox2)
@@ -512,7 +512,7 @@ Partial Class AddAccount
     Friend WithEvents PictureBox2 As PictureBox
     Friend WithEvents PictureBox3 As PictureBox
     Friend WithEvents Button1 As Button
-    Friend WithEvents Login_Login As Button
+    Friend WithEvents Hinzufügen As Button
     Friend WithEvents Zahl As Label
     Friend WithEvents Label11 As Label
     Friend WithEvents Safety As Label

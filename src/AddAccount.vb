@@ -1,5 +1,5 @@
 Public Class AddAccount
-    Private Sub Login_Login_Click(sender As Object, e As EventArgs) Handles Login_Login.Click
+    Private Sub Hinzufügen_Click(sender As Object, e As EventArgs) Handles Hinzufügen.Click
         ' The button's DialogResult is OK, so when the form is shown with ShowDialog it closes
         ' after this handler returns.
         AddUser.Adduser()

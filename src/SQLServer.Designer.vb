@@ -51,7 +51,7 @@ Partial Class SQLServer
         Me.Panel10 = New System.Windows.Forms.Panel()
         Me.PictureBox4 = New System.Windows.Forms.PictureBox()
         Me.Datenbank = New System.Windows.Forms.TextBox()
-        Me.Login_Login = New System.Windows.Forms.Button()
+        Me.Verbinden = New System.Windows.Forms.Button()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Log = New System.Windows.Forms.RichTextBox()
         Me.Button1 = New System.Windows.Forms.Button()
@@ -394,21 +394,21 @@ Partial Class SQLServer
         Me.Datenbank.TabIndex = 149
         Me.Datenbank.Text = "Datenbank"
         '
-        'Login_Login
+        'Verbinden
         '
-        Me.Login_Login.BackColor = System.Drawing.SystemColors.ControlDark
-        Me.Login_Login.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Login_Login.FlatAppearance.BorderSize = 0
-        Me.Login_Login.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Login_Login.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold)
-        Me.Login_Login.ForeColor = System.Drawing.SystemColors.Control
-        Me.Login_Login.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.Login_Login.Location = New System.Drawing.Point(177, 297)
-        Me.Login_Login.Name = "Login_Login"
-        Me.Login_Login.Size = New System.Drawing.Size(131, 39)
-        Me.Login_Login.TabIndex = 186
-        Me.Login_Login.Text = "Verbinden"
-        Me.Login_Login.UseVisualStyleBackColor = False
+        Me.Verbinden.BackColor = System.Drawing.SystemColors.ControlDark
+        Me.Verbinden.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Verbinden.FlatAppearance.BorderSize = 0
+        Me.Verbinden.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Verbinden.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold)
+        Me.Verbinden.ForeColor = System.Drawing.SystemColors.Control
+        Me.Verbinden.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.Verbinden.Location = New System.Drawing.Point(177, 297)
+        Me.Verbinden.Name = "Verbinden"
+        Me.Verbinden.Size = New System.Drawing.Size(131, 39)
+        Me.Verbinden.TabIndex = 186
+        Me.Verbinden.Text = "Verbinden"
+        Me.Verbinden.UseVisualStyleBackColor = False
         '
         'Label5
         '
@@ -512,7 +512,7 @@ Partial Class SQLServer
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Log)
         Me.Controls.Add(Me.Label5)
-        Me.Controls.Add(Me.Login_Login)
+        Me.Controls.Add(Me.Verbinden)
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Panel8)
@@ -586,7 +586,7 @@ Partial Class SQLServer
     Friend WithEvents Panel10 As Panel
     Friend WithEvents PictureBox4 As PictureBox
     Friend WithEvents Datenbank As TextBox
-    Friend WithEvents Login_Login As Button
+    Friend WithEvents Verbinden As Button
     Friend WithEvents Label5 As Label
     Friend WithEvents Log As RichTextBox
     Friend WithEvents Button1 As Button

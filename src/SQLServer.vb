@@ -1,6 +1,6 @@
 Public Class SQLServer
 
-    Private Sub Login_Login_Click(sender As Object, e As EventArgs) Handles Login_Login.Click
+    Private Sub Verbinden_Click(sender As Object, e As EventArgs) Handles Verbinden.Click
         If Is_possible() = False Then
             MsgBox("Bitte fülle alle Felder aus!", MsgBoxStyle.Exclamation)
         Else

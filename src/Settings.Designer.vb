@@ -32,7 +32,7 @@ Partial Class Settings
         Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.RadioButton3 = New System.Windows.Forms.RadioButton()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
-        Me.StartLogin = New System.Windows.Forms.Button()
+        Me.Speichern = New System.Windows.Forms.Button()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -151,21 +151,21 @@ Partial Class Settings
         Me.ToolTip1.SetToolTip(Me.CheckBox1, resources.GetString("CheckBox1.ToolTip"))
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
-        'StartLogin
+        'Speichern
         '
-        Me.StartLogin.BackColor = System.Drawing.SystemColors.ControlDark
-        Me.StartLogin.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.StartLogin.FlatAppearance.BorderSize = 0
-        Me.StartLogin.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.StartLogin.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold)
-        Me.StartLogin.ForeColor = System.Drawing.SystemColors.Control
-        Me.StartLogin.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.StartLogin.Location = New System.Drawing.Point(214, 629)
-        Me.StartLogin.Name = "StartLogin"
-        Me.StartLogin.Size = New System.Drawing.Size(145, 39)
-        Me.StartLogin.TabIndex = 178
-        Me.StartLogin.Text = "Speichern"
-        Me.StartLogin.UseVisualStyleBackColor = False
+        Me.Speichern.BackColor = System.Drawing.SystemColors.ControlDark
+        Me.Speichern.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Speichern.FlatAppearance.BorderSize = 0
+        Me.Speichern.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Speichern.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold)
+        Me.Speichern.ForeColor = System.Drawing.SystemColors.Control
+        Me.Speichern.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.Speichern.Location = New System.Drawing.Point(214, 629)
+        Me.Speichern.Name = "Speichern"
+        Me.Speichern.Size = New System.Drawing.Size(145, 39)
+        Me.Speichern.TabIndex = 178
+        Me.Speichern.Text = "Speichern"
+        Me.Speichern.UseVisualStyleBackColor = False
         '
         'CheckBox2
         '
@@ -351,7 +351,7 @@ Partial Class Settings
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.CheckBox2)
-        Me.Controls.Add(Me.StartLogin)
+        Me.Controls.Add(Me.Speichern)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.RadioButton3)
         Me.Controls.Add(Me.RadioButton2)
@@ -379,7 +379,7 @@ Partial Class Settings
     Friend WithEvents RadioButton2 As RadioButton
     Friend WithEvents RadioButton3 As RadioButton
     Friend WithEvents CheckBox1 As CheckBox
-    Friend WithEvents StartLogin As Button
+    Friend WithEvents Speichern As Button
     Friend WithEvents CheckBox2 As CheckBox
     Friend WithEvents Label1 As Label
     Friend WithEvents Label2 As Label

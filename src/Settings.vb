@@ -51,7 +51,7 @@ Public Class Settings
 #End Region
 
 #Region "Laden"
-    Private Sub StartLogin_Click(sender As Object, e As EventArgs) Handles StartLogin.Click
+    Private Sub Speichern_Click(sender As Object, e As EventArgs) Handles Speichern.Click
 
         Try
             ' The order must match the mapping in Settings_Load: indexes 0 to 2 are the radio
@@ -104,7 +104,7 @@ Public Class Settings
     End Sub
 
     ''' <summary>
-    ''' The index order must match the control order used in Settings_Load and StartLogin_Click.
+    ''' The index order must match the control order used in Settings_Load and Speichern_Click.
     ''' </summary>
     Public Function Get_default_Wert(Index As Integer) As String
 

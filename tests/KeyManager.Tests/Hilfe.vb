@@ -124,7 +124,7 @@ Friend Module Hilfe
         Formular.SAntwort.Text = Antwort
         Formular.Email.Text = Name & "@localhost"
         Antworte(OK)
-        Formular.Login_Login.PerformClick()
+        Formular.Hinzufügen.PerformClick()
         Warten()
         Haupt.AktUser.Text = Name
         Return Bild

@@ -34,7 +34,7 @@ Public Class KontoTests
         KeyManager.AddUser.Run_Site()
         MyProject.Forms.AddAccount.Benutzernamen.Text = "anna"
         Antworte(OK)
-        MyProject.Forms.AddAccount.Login_Login.PerformClick()
+        MyProject.Forms.AddAccount.Hinzufügen.PerformClick()
         Warten()
         StringAssert.Contains("Bitte fülle alle Felder aus", Gesehen.Single)
         Assert.IsFalse(IO.File.Exists(Ordner & "/Account/anna.INI"))

@@ -48,7 +48,7 @@ Public Class ProgrammTests
         Dim Form = MyProject.Forms.Settings
         Assert.IsFalse(Form.CheckBox2.Checked)
         Form.CheckBox2.Checked = True
-        Form.StartLogin.PerformClick()
+        Form.Speichern.PerformClick()
         Warten()
         StringAssert.Contains("Einstellungen wurden gespeichert", Gesehen.Last)
         Assert.IsTrue(CBool(Form.Read_Setting(4, "anna")))

@@ -37,12 +37,12 @@ Public Class ServerTests
             Form.Loginpasswort.Text = "km-pass"
             ' The user name still holds its placeholder.
             Antworte(OK)
-            Form.Login_Login.PerformClick()
+            Form.Verbinden.PerformClick()
             Warten()
             StringAssert.Contains("Bitte fülle alle Felder aus", Gesehen.Last)
             Form.LoginName.Text = "km"
             Antworte(OK, Ja)
-            Form.Login_Login.PerformClick()
+            Form.Verbinden.PerformClick()
             Warten()
             StringAssert.Contains("Server Verbindung hergestellt", Gesehen(Gesehen.Count - 2))
             Assert.AreEqual(KeyManager.Verschlüsseln.GetMD5FromString("Geheim1!"), Abfrage("SELECT Passwort FROM nutzer WHERE Username = @p0", "anna"))
