@@ -12,7 +12,7 @@ Public Class Settings
     ''' </summary>
     Const Settings_Count As Integer = 11
 
-#Region "Position"
+#Region "Laden"
     Private Sub Settings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dim Benutzer As String = HS.AktUser.Text
@@ -50,7 +50,7 @@ Public Class Settings
     End Sub
 #End Region
 
-#Region "Laden"
+#Region "Speichern"
     Private Sub Speichern_Click(sender As Object, e As EventArgs) Handles Speichern.Click
 
         Try
